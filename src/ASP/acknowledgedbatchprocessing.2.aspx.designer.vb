@@ -16,7 +16,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblchequedate As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txtChequeDate control.
@@ -25,7 +24,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtChequeDate As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''Label12 control.
@@ -34,7 +32,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents Label12 As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txtTransferDate control.
@@ -43,7 +40,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtTransferDate As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''Labelacno control.
@@ -52,7 +48,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents Labelacno As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txtAccNo control.
@@ -61,7 +56,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtAccNo As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''Label13 control.
@@ -70,7 +64,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents Label13 As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txtRefNo control.
@@ -79,7 +72,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtRefNo As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''lblbankcapt control.
@@ -88,7 +80,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblbankcapt As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txtBank control.
@@ -97,7 +88,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtBank As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''Labelswmch control.
@@ -106,7 +96,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents Labelswmch As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''ddlSwipe control.
@@ -115,7 +104,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents ddlSwipe As Global.System.Web.UI.WebControls.DropDownList
 
     '''<summary>
     '''Label14 control.
@@ -124,7 +112,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents Label14 As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''ddlBanks control.
@@ -133,7 +120,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents ddlBanks As Global.System.Web.UI.WebControls.DropDownList
 
     '''<summary>
     '''btnclearpay control.
@@ -142,7 +128,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents btnclearpay As Global.System.Web.UI.HtmlControls.HtmlInputButton
 
     '''<summary>
     '''divcollection control.
@@ -151,7 +136,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divcollection As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''divmain control.
@@ -160,7 +144,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divmain As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''txtBatcNo control.
@@ -169,7 +152,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtBatcNo As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''ddlSearch control.
@@ -178,7 +160,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents ddlSearch As Global.System.Web.UI.WebControls.DropDownList
 
     '''<summary>
     '''lblSearch control.
@@ -187,7 +168,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblSearch As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txtSearch control.
@@ -196,7 +176,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtSearch As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''txtFDate control.
@@ -205,7 +184,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtFDate As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''txtTDate control.
@@ -214,7 +192,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtTDate As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''chkOp control.
@@ -223,7 +200,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents chkOp As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
     '''<summary>
     '''Label1 control.
@@ -232,7 +208,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents Label1 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     <DebuggerNonUserCode()>
     Private Function __BuildControllblchequedate() As Label

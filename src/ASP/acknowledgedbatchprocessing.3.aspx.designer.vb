@@ -12,177 +12,142 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''<summary>
     '''chkIp control.
     '''</summary>
-    Protected WithEvents chkIp As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
     '''<summary>
     '''Label2 control.
     '''</summary>
-    Protected WithEvents Label2 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''chkParmacy control.
     '''</summary>
-    Protected WithEvents chkParmacy As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
     '''<summary>
     '''Label4 control.
     '''</summary>
-    Protected WithEvents Label4 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''chkBilling control.
     '''</summary>
-    Protected WithEvents chkBilling As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
     '''<summary>
     '''Label5 control.
     '''</summary>
-    Protected WithEvents Label5 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''divNetworkSel control.
     '''</summary>
-    Protected WithEvents divNetworkSel As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''BTNprocessSearch control.
     '''</summary>
-    Protected WithEvents BTNprocessSearch As Global.System.Web.UI.HtmlControls.HtmlInputButton
 
     '''<summary>
     '''hdnNSCode control.
     '''</summary>
-    Protected WithEvents hdnNSCode As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''btnSearchBill control.
     '''</summary>
-    Protected WithEvents btnSearchBill As Global.System.Web.UI.WebControls.Button
 
     '''<summary>
     '''btnClear control.
     '''</summary>
-    Protected WithEvents btnClear As Global.System.Web.UI.WebControls.Button
 
     '''<summary>
     '''chkVerBillOnly control.
     '''</summary>
-    Protected WithEvents chkVerBillOnly As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
     '''<summary>
     '''hdnValidate control.
     '''</summary>
-    Protected WithEvents hdnValidate As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''Label3 control.
     '''</summary>
-    Protected WithEvents Label3 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''txt_refundCash control.
     '''</summary>
-    Protected WithEvents txt_refundCash As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''txt_refunCheck control.
     '''</summary>
-    Protected WithEvents txt_refunCheck As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''txt_refunDD control.
     '''</summary>
-    Protected WithEvents txt_refunDD As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''txt_refundCredit control.
     '''</summary>
-    Protected WithEvents txt_refundCredit As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''txt_refundTotal control.
     '''</summary>
-    Protected WithEvents txt_refundTotal As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''Cheque_DD_No control.
     '''</summary>
-    Protected WithEvents Cheque_DD_No As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txt_Cheque_DD_No control.
     '''</summary>
-    Protected WithEvents txt_Cheque_DD_No As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''Cheque_DD_Date control.
     '''</summary>
-    Protected WithEvents Cheque_DD_Date As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txt_Cheque_DD_Date control.
     '''</summary>
-    Protected WithEvents txt_Cheque_DD_Date As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''Account_No control.
     '''</summary>
-    Protected WithEvents Account_No As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txt_Account_No control.
     '''</summary>
-    Protected WithEvents txt_Account_No As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''Bank control.
     '''</summary>
-    Protected WithEvents Bank As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txt_Bank control.
     '''</summary>
-    Protected WithEvents txt_Bank As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''Label17 control.
     '''</summary>
-    Protected WithEvents Label17 As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''DropDownList_dep_bank control.
     '''</summary>
-    Protected WithEvents DropDownList_dep_bank As Global.System.Web.UI.WebControls.DropDownList
 
     '''<summary>
     '''lblRemarks control.
     '''</summary>
-    Protected WithEvents lblRemarks As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txtRemarks control.
     '''</summary>
-    Protected WithEvents txtRemarks As Global.System.Web.UI.HtmlControls.HtmlTextArea
 
     '''<summary>
     '''btnRefundSave control.
     '''</summary>
-    Protected WithEvents btnRefundSave As Global.System.Web.UI.WebControls.Button
 
     '''<summary>
     '''btnRefundClear control.
     '''</summary>
-    Protected WithEvents btnRefundClear As Global.System.Web.UI.WebControls.Button
 
     '''<summary>
     '''btnRefundClose control.
     '''</summary>
-    Protected WithEvents btnRefundClose As Global.System.Web.UI.WebControls.Button
 
     '''<summary>
     '''hdnrecpno control.
     '''</summary>
-    Protected WithEvents hdnrecpno As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkIp() As HtmlInputCheckBox

@@ -359,7 +359,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents grdBatch As Global.System.Web.UI.WebControls.GridView
 
     '''<summary>
     '''__BuildControlDivNoContent builder method.
@@ -382,7 +381,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents DivNoContent As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''__BuildControldivgrid builder method.
@@ -417,7 +415,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divgrid As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''__BuildControldivcontent builder method.
@@ -446,7 +443,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divcontent As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''__BuildControllblbillcount builder method.
@@ -470,7 +466,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblbillcount As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''__BuildControllbldueamt builder method.
@@ -494,7 +489,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lbldueamt As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''__BuildControldivtotal builder method.
@@ -525,7 +519,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divtotal As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''__BuildControl__control12 builder method.
@@ -563,7 +556,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents UpdatePanel2 As Global.System.Web.UI.UpdatePanel
 
     '''<summary>
     '''__BuildControlbtnAttachment builder method.
@@ -590,7 +582,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents btnAttachment As Global.System.Web.UI.HtmlControls.HtmlButton
 
     '''<summary>
     '''__BuildControlchkWithBill builder method.
@@ -614,7 +605,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents chkWithBill As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
     '''<summary>
     '''__BuildControlbtnPrint builder method.
@@ -640,7 +630,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents btnPrint As Global.System.Web.UI.HtmlControls.HtmlInputButton
 
     '''<summary>
     '''__BuildControlbtSave builder method.
@@ -665,7 +654,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents btSave As Global.System.Web.UI.HtmlControls.HtmlInputButton
 
     '''<summary>
     '''__BuildControlMsgButton builder method.
@@ -690,7 +678,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents MsgButton As Global.System.Web.UI.WebControls.Button
 
     '''<summary>
     '''__BuildControlbtnCancel builder method.
@@ -716,7 +703,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents btnCancel As Global.System.Web.UI.WebControls.Button
 
     '''<summary>
     '''__BuildControlhdnCustomerCode builder method.
@@ -737,7 +723,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnCustomerCode As Global.System.Web.UI.WebControls.HiddenField
 
     '''<summary>
     '''__BuildControlhdnTDSPerc builder method.
@@ -758,7 +743,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnTDSPerc As Global.System.Web.UI.WebControls.HiddenField
 
     '''<summary>
     '''__BuildControlhdnRecSlNo builder method.
@@ -779,7 +763,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnRecSlNo As Global.System.Web.UI.WebControls.HiddenField
 
     '''<summary>
     '''__BuildControlhdndecimal builder method.
@@ -801,6 +784,5 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdndecimal As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 End Class
 End Namespace

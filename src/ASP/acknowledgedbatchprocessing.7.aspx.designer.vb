@@ -8,6 +8,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
 Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     Inherits NS_DischargeRequest
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __stringResource As Object
     Private Shared __fileDependencies As Object

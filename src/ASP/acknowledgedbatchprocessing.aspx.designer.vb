@@ -16,7 +16,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnDiscCategory As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''divLbl_DisAuthority control.
@@ -25,7 +24,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divLbl_DisAuthority As Global.System.Web.UI.HtmlControls.HtmlInputText
 
     '''<summary>
     '''hdnDisAuthority control.
@@ -34,7 +32,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnDisAuthority As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''divpatientID control.
@@ -43,7 +40,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divpatientID As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''trPatient control.
@@ -52,7 +48,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents trPatient As Global.System.Web.UI.HtmlControls.HtmlTableRow
 
     '''<summary>
     '''lblTotal control.
@@ -61,7 +56,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblTotal As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''divLbl_TotalColl control.
@@ -70,7 +64,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divLbl_TotalColl As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''hidRefundAmt control.
@@ -79,7 +72,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hidRefundAmt As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''lblBalance control.
@@ -88,7 +80,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblBalance As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''divLbl_TotalBalance control.
@@ -97,7 +88,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divLbl_TotalBalance As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''RefundButton control.
@@ -106,7 +96,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents RefundButton As Global.System.Web.UI.WebControls.Button
 
     '''<summary>
     '''lblRecNo control.
@@ -115,7 +104,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblRecNo As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txtTTotal control.
@@ -124,7 +112,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtTTotal As Global.System.Web.UI.HtmlControls.HtmlInputText
 
     '''<summary>
     '''hdnTTotal control.
@@ -133,7 +120,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnTTotal As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''lblTBill control.
@@ -142,7 +128,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblTBill As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''hdnTBill control.
@@ -151,7 +136,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnTBill As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''hdnTDiscount control.
@@ -160,7 +144,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnTDiscount As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''hdnTWrite control.
@@ -169,7 +152,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnTWrite As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''hdnTExtra control.
@@ -178,7 +160,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnTExtra As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''hdnTPending control.
@@ -187,7 +168,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnTPending As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''hdnTTDS control.
@@ -196,7 +176,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnTTDS As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''hdnbillno control.
@@ -205,7 +184,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents hdnbillno As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
     '''<summary>
     '''lblTDiscount control.
@@ -214,7 +192,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblTDiscount As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''lblTWrite control.
@@ -223,7 +200,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblTWrite As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''lblTDS control.
@@ -232,7 +208,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblTDS As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''lblTPending control.
@@ -241,7 +216,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblTPending As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''lblTExtra control.
@@ -250,7 +224,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblTExtra As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''lblWarning control.
@@ -259,7 +232,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents lblWarning As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''divAmtsettled control.
@@ -268,7 +240,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents divAmtsettled As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
     '''txtCash control.
@@ -277,7 +248,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtCash As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''txtCheque control.
@@ -286,7 +256,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtCheque As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''txtDD control.
@@ -295,7 +264,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtDD As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''txtCredit control.
@@ -304,7 +272,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtCredit As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''txtTransfer control.
@@ -313,7 +280,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtTransfer As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''Lblchkddno control.
@@ -322,7 +288,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents Lblchkddno As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''txtChequeNo control.
@@ -331,7 +296,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents txtChequeNo As Global.System.Web.UI.WebControls.TextBox
 
     '''<summary>
     '''Labelbpayment control.
@@ -340,7 +304,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents Labelbpayment As Global.System.Web.UI.WebControls.Label
 
     '''<summary>
     '''ddl_bankpayment control.
@@ -349,7 +312,6 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents ddl_bankpayment As Global.System.Web.UI.WebControls.DropDownList
 
     <Global.System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlhdnDiscCategory() As HtmlInputHidden

@@ -1,0 +1,88 @@
+Imports System.Configuration
+Imports System.IO
+Imports System.Web.Hosting
+Imports Mono.Data.Sqlite
+
+Namespace Cylaza.Mediware.CAS.Core
+
+    ''' <summary>
+    ''' The hospital database: an SQLite file named by the DatabaseFile setting. When the file is
+    ''' missing, it is made from App_Data/Schema.sql. Values always go in as parameters, given as
+    ''' name and value pairs ("@name", value, ...).
+    ''' </summary>
+    Friend NotInheritable Class Db
+        Private Shared ReadOnly CreateLock As New Object
+
+        Friend Shared Function Open() As SqliteConnection
+            Dim file As String = HostingEnvironment.MapPath(ConfigurationManager.AppSettings("DatabaseFile"))
+            SyncLock CreateLock
+                Dim isNew As Boolean = Not System.IO.File.Exists(file)
+                Dim con As New SqliteConnection("Data Source=" & file)
+                con.Open()
+                If isNew Then
+                    Using cmd As New SqliteCommand(System.IO.File.ReadAllText(HostingEnvironment.MapPath("~/App_Data/Schema.sql")), con)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End If
+                Return con
+            End SyncLock
+        End Function
+
+        Friend Shared Function Command(ByVal con As SqliteConnection, ByVal tran As IDbTransaction, ByVal sql As String, ByVal args() As Object) As SqliteCommand
+            Dim cmd As New SqliteCommand(sql, con, CType(tran, SqliteTransaction))
+            For i As Integer = 0 To args.Length - 2 Step 2
+                cmd.Parameters.AddWithValue(CStr(args(i)), If(args(i + 1), DBNull.Value))
+            Next
+            Return cmd
+        End Function
+
+        Friend Shared Function Query(ByVal sql As String, ByVal ParamArray args() As Object) As DataTable
+            Dim dt As New DataTable
+            Using con As SqliteConnection = Open(), cmd As SqliteCommand = Command(con, Nothing, sql, args), reader As IDataReader = cmd.ExecuteReader()
+                dt.Load(reader)
+            End Using
+            Return dt
+        End Function
+
+        Friend Shared Function Scalar(ByVal sql As String, ByVal ParamArray args() As Object) As Object
+            Using con As SqliteConnection = Open(), cmd As SqliteCommand = Command(con, Nothing, sql, args)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Function
+
+        ''' <summary>
+        ''' Runs the work in a transaction of its own, or in the one given; commits only what it
+        ''' began, and rolls it back when the work fails.
+        ''' </summary>
+        Friend Shared Function InTransaction(ByVal tran As IDbTransaction, ByVal work As Func(Of IDbTransaction, Boolean)) As Boolean
+            If tran IsNot Nothing Then Return work(tran)
+            Using con As SqliteConnection = Open(), own As SqliteTransaction = con.BeginTransaction()
+                If work(own) Then
+                    own.Commit()
+                    Return True
+                End If
+                own.Rollback()
+                Return False
+            End Using
+        End Function
+
+        ''' <summary>Inserts a row in the transaction; returns its row id.</summary>
+        Friend Shared Function Insert(ByVal tran As IDbTransaction, ByVal sql As String, ByVal ParamArray args() As Object) As Long
+            Using cmd As SqliteCommand = Command(CType(tran.Connection, SqliteConnection), tran, sql & "; SELECT last_insert_rowid();", args)
+                Return CLng(cmd.ExecuteScalar())
+            End Using
+        End Function
+
+        ''' <summary>Dates are kept as text that sorts by time: yyyy-MM-dd HH:mm:ss.</summary>
+        Friend Shared Function DateText(ByVal value As Date) As String
+            Return value.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+        End Function
+
+        ''' <summary>A date left at its default means no bound: Nothing (NULL) in the query.</summary>
+        Friend Shared Function DateBound(ByVal value As Date) As Object
+            If value = Nothing Then Return Nothing
+            Return value.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture)
+        End Function
+    End Class
+
+End Namespace
