@@ -11,6 +11,7 @@ else
     site=$(cd "$2" && pwd)
 fi
 run=$(mktemp -d)
+chmod 755 "$run"
 trap 'kill $(jobs -p) 2>/dev/null; rm -rf "$run"' EXIT
 cat > "$run/nginx.conf" <<CONF
 daemon off;

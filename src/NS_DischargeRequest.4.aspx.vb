@@ -303,9 +303,9 @@ Partial Class NS_DischargeRequest
             txt = CType(grdBatch.Rows(0).FindControl("txtPaid"), System.Web.UI.WebControls.TextBox)
             txt.Focus()
 
-            ' The column is hidden by its position. Adding or reordering columns in the markup
-            ' changes which column disappears.
-            grdBatch.Columns(16).Visible = False
+            ' The column is hidden by its position: 15 holds the row's hidden fields, and 16 the
+            ' row's Save button, which must stay for grdBatch_RowCommand.
+            grdBatch.Columns(15).Visible = False
 
             btSave.Style("display") = "Normal"
             ' In with-bills mode the customer and receipt date are shown as fixed values, and both

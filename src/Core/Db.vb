@@ -38,8 +38,8 @@ Namespace Cylaza.Mediware.CAS.Core
 
         Friend Shared Function Query(ByVal sql As String, ByVal ParamArray args() As Object) As DataTable
             Dim dt As New DataTable
-            Using con As SqliteConnection = Open(), cmd As SqliteCommand = Command(con, Nothing, sql, args), reader As IDataReader = cmd.ExecuteReader()
-                dt.Load(reader)
+            Using con As SqliteConnection = Open(), cmd As SqliteCommand = Command(con, Nothing, sql, args), adapter As New SqliteDataAdapter(cmd)
+                adapter.Fill(dt)
             End Using
             Return dt
         End Function
