@@ -62,19 +62,19 @@ Public Class Browser
     End Sub
 
     ''' <summary>The form's fields as the browser would post them.</summary>
-    Public Function Fields() As Dictionary(Of String, String)
+    Public Function Fields(Optional ByVal withDisabled As Boolean = False) As Dictionary(Of String, String)
         Dim form As New Dictionary(Of String, String)
         For Each tag As Match In Regex.Matches(Html, "<input\b[^>]*>")
             Dim a As Dictionary(Of String, String) = Attributes(tag.Value)
             Dim type As String = If(a.ContainsKey("type"), a("type"), "text")
-            If Not a.ContainsKey("name") OrElse a.ContainsKey("disabled") OrElse {"submit", "button", "image"}.Contains(type) Then Continue For
+            If Not a.ContainsKey("name") OrElse (a.ContainsKey("disabled") And Not withDisabled) OrElse {"submit", "button", "image"}.Contains(type) Then Continue For
             If type = "checkbox" AndAlso Not a.ContainsKey("checked") Then Continue For
             form(a("name")) = If(a.ContainsKey("value"), a("value"), If(type = "checkbox", "on", ""))
         Next
         For Each tag As Match In Regex.Matches(Html, "<select\b([^>]*)>(.*?)</select>", RegexOptions.Singleline)
             Dim a As Dictionary(Of String, String) = Attributes(tag.Groups(1).Value)
             Dim options As List(Of Dictionary(Of String, String)) = Regex.Matches(tag.Groups(2).Value, "<option\b[^>]*>").Cast(Of Match).Select(Function(o) Attributes(o.Value)).ToList()
-            If options.Count > 0 AndAlso Not a.ContainsKey("disabled") Then form(a("name")) = If(options.FirstOrDefault(Function(o) o.ContainsKey("selected")), options(0))("value")
+            If options.Count > 0 AndAlso (withDisabled Or Not a.ContainsKey("disabled")) Then form(a("name")) = If(options.FirstOrDefault(Function(o) o.ContainsKey("selected")), options(0))("value")
         Next
         For Each tag As Match In Regex.Matches(Html, "<textarea\b([^>]*)>(.*?)</textarea>", RegexOptions.Singleline)
             form(Attributes(tag.Groups(1).Value)("name")) = HttpUtility.HtmlDecode(tag.Groups(2).Value.TrimStart(ControlChars.Cr, ControlChars.Lf))
@@ -87,8 +87,9 @@ Public Class Browser
             ToDictionary(Function(g) g.Key, Function(g) HttpUtility.HtmlDecode(g.First().Groups(2).Value))
     End Function
 
+    ''' <summary>The value that the field shows, disabled or not.</summary>
     Public Function Value(ByVal name As String) As String
-        Dim form As Dictionary(Of String, String) = Fields()
+        Dim form As Dictionary(Of String, String) = Fields(True)
         Return If(form.ContainsKey(name), form(name), Nothing)
     End Function
 
