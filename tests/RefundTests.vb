@@ -59,7 +59,7 @@ Public Class RefundTests
         Assert.Equal({"Enter cheque date"}, page.Press("btnRefundSave", "txt_refunCheck", "400", "txt_refundTotal", "400").Warnings())
         Assert.Contains("Credit card expired", page.Press("btnRefundSave", "txt_refundCredit", "400", "txt_refundTotal", "400", "txt_Account_No", "A N Other",
                                                         "txt_Cheque_DD_No", "4111", "txt_Cheque_DD_Date", Shown(-1), "txt_Bank", "City").Warnings())
-        Assert.Equal({"Please select amount releasing bank"}, page.Press("btnRefundSave", "txt_refunCheck", "400", "txt_refundTotal", "400",
+        Assert.Equal({"Please select amount releasing bank"}, page.Press("btnRefundSave", "txt_refundCredit", "0", "txt_refunCheck", "400", "txt_refundTotal", "400",
                                                                         "txt_Cheque_DD_No", "CHQ9", "txt_Cheque_DD_Date", Shown(0), "txt_Bank", "City").Warnings())
         Assert.Equal(0, Refunds("008004"))
         page.Press("btnRefundSave", "txt_refunCheck", "400", "txt_refundTotal", "400", "txt_Cheque_DD_No", "CHQ9", "txt_Cheque_DD_Date", Shown(0),
