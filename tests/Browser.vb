@@ -46,7 +46,7 @@ Public Class Browser
         Dim form As Dictionary(Of String, String) = Fields()
         form("__EVENTTARGET") = target
         form("__EVENTARGUMENT") = argument
-        If button IsNot Nothing Then form(button) = "x"
+        If button IsNot Nothing Then form(button) = "1"
         For i As Integer = 0 To changes.Length - 1 Step 2
             If changes(i + 1) Is Nothing Then form.Remove(changes(i)) Else form(changes(i)) = changes(i + 1)
         Next
