@@ -9,8 +9,8 @@ Public Module Data
     End Function
 
     ''' <summary>A day counted from today, as the page shows dates.</summary>
-    Public Function Shown(ByVal offset As Integer) As String
-        Return Date.Today.AddDays(offset).ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
+    Public Function Shown(ByVal offset As Integer, Optional ByVal months As Integer = 0) As String
+        Return Date.Today.AddMonths(months).AddDays(offset).ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
     End Function
 
     Public Sub AddCustomer(ByVal site As Site, ByVal code As String, ByVal name As String, Optional ByVal creditDays As Integer = 0)

@@ -123,7 +123,7 @@ Public Class LookupTests
         Assert.Equal("", page.Value("txtSearch"))
         Assert.Equal("Bill #", page.Text("lblSearch"))
         Assert.Equal("BillNo", page.Value("ddlSearch"))
-        Assert.Equal(Date.Today.AddMonths(-6).ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture), page.Value("txtRFDate"))
+        Assert.Equal(Shown(0, months:=-6), page.Value("txtRFDate"))
         Assert.Equal("", page.Text("lblbillcount"))
         Assert.Equal("1000.00", page.Text("divLbl_TotalColl"))
 

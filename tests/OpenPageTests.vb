@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 <Collection("Site")>
 Public Class OpenPageTests
     Private ReadOnly site As Site
@@ -7,10 +5,6 @@ Public Class OpenPageTests
     Public Sub New(ByVal site As Site)
         Me.site = site
     End Sub
-
-    Private Shared Function Today(Optional ByVal months As Integer = 0) As String
-        Return Date.Today.AddMonths(months).ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
-    End Function
 
     <Fact>
     Public Sub OpensWithTheCounterBanksSwipeMachinesPaymentTypesAndTodaysDates()
@@ -22,9 +16,9 @@ Public Class OpenPageTests
         Assert.Contains("<option value=""OBK1"">City Bank</option>", page.Html)
         Assert.Contains("<option value=""OBK1,OSW1"">Desk Swipe</option>", page.Html)
         Assert.Contains("<option value=""OBP1"">Online Transfer</option>", page.Html)
-        Assert.Equal(Today(-6), page.Value("txtRFDate"))
-        Assert.Equal(Today(), page.Value("txtRTDate"))
-        Assert.Equal(Today(), page.Value("txtRecDate"))
+        Assert.Equal(Shown(0, months:=-6), page.Value("txtRFDate"))
+        Assert.Equal(Shown(0), page.Value("txtRTDate"))
+        Assert.Equal(Shown(0), page.Value("txtRecDate"))
         Assert.Equal("Credit Bill Settlement", page.Text("divtitle"))
     End Sub
 
@@ -62,6 +56,16 @@ Public Class OpenPageTests
         page.Open()
         Assert.Equal("Counter : Desk D", page.Text("lblCounter"))
         Assert.Equal("OC5", page.Value("hdnCounterCode"))
+        ' Where several hospitals share the program, the dialog offers them too, the given one chosen.
+        site.Sql("INSERT INTO MULTIHOSPITAL VALUES ('OPEN3', 'North Wing', 'N'), ('OPEN4', 'South Wing', 'N'); UPDATE HOSPITAL SET HS_MULTIHOSP = 'Y'")
+        Try
+            dialog = page.PageMethod("SelectCounter", "{""sMhCode"":""OPEN3""}")
+            Assert.Contains("value=\u0027OPEN3\u0027 selected \u003eNorth Wing", dialog)
+            Assert.Contains("value=\u0027OPEN4\u0027\u003eSouth Wing", dialog)
+            Assert.Contains("value=\u0027OC5\u0027\u003eDesk D", dialog)
+        Finally
+            site.Sql("UPDATE HOSPITAL SET HS_MULTIHOSP = 'N'")
+        End Try
     End Sub
 
 End Class
