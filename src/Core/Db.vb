@@ -14,13 +14,13 @@ Namespace Cylaza.Mediware.CAS.Core
         Private Shared ReadOnly CreateLock As New Object
 
         Friend Shared Function Open() As SqliteConnection
-            Dim file As String = HostingEnvironment.MapPath(ConfigurationManager.AppSettings("DatabaseFile"))
+            Dim dbFile As String = HostingEnvironment.MapPath(ConfigurationManager.AppSettings("DatabaseFile"))
             SyncLock CreateLock
-                Dim isNew As Boolean = Not System.IO.File.Exists(file)
-                Dim con As New SqliteConnection("Data Source=" & file)
+                Dim isNew As Boolean = Not File.Exists(dbFile)
+                Dim con As New SqliteConnection("Data Source=" & dbFile)
                 con.Open()
                 If isNew Then
-                    Using cmd As New SqliteCommand(System.IO.File.ReadAllText(HostingEnvironment.MapPath("~/App_Data/Schema.sql")), con)
+                    Using cmd As New SqliteCommand(File.ReadAllText(HostingEnvironment.MapPath("~/App_Data/Schema.sql")), con)
                         cmd.ExecuteNonQuery()
                     End Using
                 End If

@@ -37,9 +37,9 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' Appends the message and the exception to App_Data/ErrorLog.txt of the site.
         ''' </summary>
         Public Sub AddToLogFile(ByVal message As String, ByVal ex As Exception, ByVal pageName As String, ByVal userCode As String)
-            Dim file As String = Path.Combine(HttpRuntime.AppDomainAppPath, "App_Data", "ErrorLog.txt")
+            Dim logFile As String = Path.Combine(HttpRuntime.AppDomainAppPath, "App_Data", "ErrorLog.txt")
             SyncLock GetType(GenFunction)
-                System.IO.File.AppendAllText(file, Date.Now.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & " " & pageName & " " & userCode & " " & message & Environment.NewLine & If(ex Is Nothing, "", ex.ToString() & Environment.NewLine))
+                File.AppendAllText(logFile, Date.Now.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) & " " & pageName & " " & userCode & " " & message & Environment.NewLine & If(ex Is Nothing, "", ex.ToString() & Environment.NewLine))
             End SyncLock
         End Sub
 

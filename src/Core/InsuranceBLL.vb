@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 Namespace Cylaza.Mediware.CAS.Core
 
     ''' <summary>
@@ -7,8 +5,6 @@ Namespace Cylaza.Mediware.CAS.Core
     ''' and claims, what each receipt settled of them, and refunds of a receipt's balance.
     ''' </summary>
     Public Class InsuranceBLL
-
-        Private Const ReceiptAmount As String = "r.RCN_CASH + r.RCN_CHEQUE + r.RCN_DD + r.RCN_CREDITCARD + r.RCN_NEFT"
 
 #Region "Settings and lists"
 
@@ -73,7 +69,7 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' </summary>
         Public Function GetRecieptDetails(ByVal fromDate As Date, ByVal toDate As Date, ByVal receiptNo As String, ByVal counterCode As String, ByVal multiHospitalCode As String) As DataTable
             Return Db.Query("SELECT r.RC_NO, r.RC_SLNO AS RCC_SLNO, strftime('%d/%m/%Y', r.RCD_DATE) AS RCD_DATE, r.CU_CODE, c.CUC_NAME, c.CUN_CRDAYS, c.CUN_TDSPER, " &
-                            "CAST(" & ReceiptAmount & " AS REAL) AS Amount, " &
+                            "CAST(r.RCN_CASH + r.RCN_CHEQUE + r.RCN_DD + r.RCN_CREDITCARD + r.RCN_NEFT AS REAL) AS Amount, " &
                             "(SELECT SUM(f.RFN_CASH + f.RFN_CHEQUE + f.RFN_DD + f.RFN_CREDITCARD + f.RFN_NEFT) FROM RECEIPTREFUND f WHERE f.RC_SLNO = r.RC_SLNO) AS Refund, " &
                             "r.RCC_WITHDETAILS, r.RCC_CHQDDNO, r.RCC_PTNO, p.PTC_PTNAME, r.RCC_PATIENTADVANCE AS PATIENTADVANCE, " &
                             "a.DAC_DESC AS DisAuthority, r.DA_CODE, g.DCC_DESC AS DisCategory, r.DC_CODE, r.RCC_FILEATTACH AS FILEATTACH, " &
