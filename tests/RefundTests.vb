@@ -57,6 +57,7 @@ Public Class RefundTests
     Public Sub ChequeAndCardRefundsNeedTheirDetails()
         Dim page As Browser = OpenRefund("RF4", "008004")
         Assert.Equal({"Enter cheque date"}, page.Press("btnRefundSave", "txt_refunCheck", "400", "txt_refundTotal", "400").Warnings())
+        Assert.Contains("Enter card name", page.Press("btnRefundSave", "txt_refunCheck", "0", "txt_refundCredit", "400", "txt_refundTotal", "400", "txt_Cheque_DD_No", "4111").Warnings())
         Assert.Contains("Credit card expired", page.Press("btnRefundSave", "txt_refundCredit", "400", "txt_refundTotal", "400", "txt_Account_No", "A N Other",
                                                         "txt_Cheque_DD_No", "4111", "txt_Cheque_DD_Date", Shown(-1), "txt_Bank", "City").Warnings())
         Assert.Equal({"Please select amount releasing bank"}, page.Press("btnRefundSave", "txt_refundCredit", "0", "txt_refunCheck", "400", "txt_refundTotal", "400",
