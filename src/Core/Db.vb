@@ -51,20 +51,19 @@ Namespace Cylaza.Mediware.CAS.Core
         End Function
 
         ''' <summary>
-        ''' Runs the work in a transaction of its own, or in the one given; commits only what it
-        ''' began, and rolls it back when the work fails.
+        ''' Runs the work in the transaction given, or in one of its own that it commits; a failure
+        ''' in the work rolls its own transaction back.
         ''' </summary>
-        Friend Shared Function InTransaction(ByVal tran As IDbTransaction, ByVal work As Func(Of IDbTransaction, Boolean)) As Boolean
-            If tran IsNot Nothing Then Return work(tran)
+        Friend Shared Sub InTransaction(ByVal tran As IDbTransaction, ByVal work As Action(Of IDbTransaction))
+            If tran IsNot Nothing Then
+                work(tran)
+                Return
+            End If
             Using con As SqliteConnection = Open(), own As SqliteTransaction = con.BeginTransaction()
-                If work(own) Then
-                    own.Commit()
-                    Return True
-                End If
-                own.Rollback()
-                Return False
+                work(own)
+                own.Commit()
             End Using
-        End Function
+        End Sub
 
         ''' <summary>Inserts a row in the transaction; returns its row id.</summary>
         Friend Shared Function Insert(ByVal tran As IDbTransaction, ByVal sql As String, ByVal ParamArray args() As Object) As Long

@@ -96,7 +96,7 @@ Namespace Cylaza.Mediware.CAS.Core
         Public Function InsertReceiptMaster(ByVal collection As CollectionDTO, ByVal tran As IDbTransaction) As CollectionDTO
             collection.RecieptSlno = ""
             Try
-                Db.InTransaction(tran, Function(t) StoreReceipt(t, collection))
+                Db.InTransaction(tran, Sub(t) StoreReceipt(t, collection))
             Catch ex As Exception
                 collection.RecieptSlno = ""
                 LogError("InsertReceiptMaster", ex, collection.UserCode)
@@ -107,14 +107,14 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' <summary>A new receipt and its detail rows in one transaction: all stored, or none.</summary>
         Public Function InsertAllReciept(ByVal collection As CollectionDTO, ByVal insurance As InsuranceDto, ByVal flag As String, ByVal tran As IDbTransaction) As Boolean
             Try
-                Return Db.InTransaction(tran, Function(t)
-                                                  StoreReceipt(t, collection)
-                                                  For Each detail As ReceiptDetailsDto In insurance.ReceiptItemsList
-                                                      detail.RecieptSlno = collection.RecieptSlno
-                                                      StoreDetail(t, detail)
-                                                  Next
-                                                  Return True
-                                              End Function)
+                Db.InTransaction(tran, Sub(t)
+                                           StoreReceipt(t, collection)
+                                           For Each detail As ReceiptDetailsDto In insurance.ReceiptItemsList
+                                               detail.RecieptSlno = collection.RecieptSlno
+                                               StoreDetail(t, detail)
+                                           Next
+                                       End Sub)
+                Return True
             Catch ex As Exception
                 LogError("InsertAllReciept", ex, collection.UserCode)
                 Return False
@@ -130,12 +130,12 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' <summary>Stores the detail rows: all of them, or none.</summary>
         Public Function InsertAllRecieptDetails(ByVal insurance As InsuranceDto, ByVal flag As String) As Boolean
             Try
-                Return Db.InTransaction(Nothing, Function(t)
-                                                     For Each detail As ReceiptDetailsDto In insurance.ReceiptItemsList
-                                                         StoreDetail(t, detail)
-                                                     Next
-                                                     Return True
-                                                 End Function)
+                Db.InTransaction(Nothing, Sub(t)
+                                              For Each detail As ReceiptDetailsDto In insurance.ReceiptItemsList
+                                                  StoreDetail(t, detail)
+                                              Next
+                                          End Sub)
+                Return True
             Catch ex As Exception
                 LogError("InsertAllRecieptDetails", ex, "")
                 Return False
@@ -145,7 +145,7 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' <summary>Stores a refund of the receipt (RecieptSlno) with its payment modes; True when stored.</summary>
         Public Function RefundReceiptMaster(ByVal refund As CollectionDTO) As Boolean
             Try
-                Return Db.InTransaction(Nothing, Function(t)
+                Db.InTransaction(Nothing, Sub(t)
                                                      Db.Insert(t, "INSERT INTO RECEIPTREFUND (RC_SLNO, RFD_DATE, MH_CODE, CN_CODE, RFC_FINYEAR, RFC_USERCODE, RFC_PTNO, " &
                                                                "RFN_CASH, RFN_CHEQUE, RFN_DD, RFN_CREDITCARD, RFN_NEFT, RFC_CHQDDNO, RFD_CHQDDDATE, RFC_ACCOUNTNO, RFC_BANK, RFC_CARDNAME, " &
                                                                "RFC_HOSPITALBANK, RFC_BPCODE, RFC_BANKTRANSTYPE, RFC_REMARKS) VALUES (@sl, @date, @mh, @cn, @fy, @user, @pt, " &
@@ -156,15 +156,15 @@ Namespace Cylaza.Mediware.CAS.Core
                                                                "@chqno", refund.ChequeOrDdNo, "@chqdate", Db.DateBound(refund.ChequeOrDdDate), "@acc", refund.AccountNo,
                                                                "@bank", refund.Bank, "@cardname", refund.CreditCardName, "@hbank", refund.HospitalBank,
                                                                "@bp", refund.Bp_code, "@bptype", refund.ins_Banktranstype, "@remarks", refund.RefundRemarks)
-                                                     Return True
-                                                 End Function)
+                                                 End Sub)
+                Return True
             Catch ex As Exception
                 LogError("RefundReceiptMaster", ex, refund.UserCode)
                 Return False
             End Try
         End Function
 
-        Private Function StoreReceipt(ByVal t As IDbTransaction, ByVal collection As CollectionDTO) As Boolean
+        Private Sub StoreReceipt(ByVal t As IDbTransaction, ByVal collection As CollectionDTO)
             collection.RecieptSlno = CStr(Db.Insert(t, "INSERT INTO RECEIPT (RC_NO, RCD_DATE, MH_CODE, CN_CODE, CU_CODE, RCC_FINYEAR, RCC_USERCODE, " &
                                                     "RCN_CASH, RCN_CHEQUE, RCN_DD, RCN_CREDITCARD, RCN_NEFT, RCC_CHQDDNO, RCD_CHQDDDATE, RCC_ACCOUNTNO, RCC_BANK, RCC_CARDNAME, " &
                                                     "RCC_SWIPECODE, RCC_HOSPITALBANK, RCC_BPCODE, RCC_BANKTRANSTYPE, RCD_NEFTDATE, RCC_NEFTREFNO, RCC_NEFTBANK, " &
@@ -180,8 +180,7 @@ Namespace Cylaza.Mediware.CAS.Core
                                                     "@bptype", collection.ins_Banktranstype, "@neftdate", Db.DateBound(collection.NeftDate), "@neftref", collection.NeftRefNo,
                                                     "@neftbank", collection.NeftBank, "@da", collection.DiscountAuthority, "@dc", collection.DicountCategory,
                                                     "@discount", collection.Discount, "@dispute", collection.DisputAmount, "@pending", collection.PendingAmt))
-            Return True
-        End Function
+        End Sub
 
         Private Sub StoreDetail(ByVal t As IDbTransaction, ByVal detail As ReceiptDetailsDto)
             Db.Insert(t, "INSERT INTO RECEIPTDETAIL (RC_SLNO, RC_NO, RCD_DATE, RDN_ORDER, Module, OPC_SLNO, OPNO, OPDATE, IPNO, INSURANCECLAIM, OUCODE, CN_CODE, MH_CODE, " &
