@@ -371,10 +371,10 @@ Partial Class NS_DischargeRequest
             genfun.RunScript(Me, " $('#txt_refundCash,#txt_refunCheck,#txt_refunDD,#txt_refundCredit,#txt_refundBankTransfer').keyup();", True)
             Return
         Else
-            RefundAmt = Convert.ToDecimal(txt_refundTotal.Text)
-            Totcollection = Convert.ToDecimal(divLbl_TotalColl.Text)
+            RefundAmt = Val(txt_refundTotal.Text)
+            Totcollection = Val(divLbl_TotalColl.Text)
             Totrefund = Convert.ToDecimal(txtTTotal.Value)
-            DepositAmt = Convert.ToDecimal(hidRefundAmt.Value)
+            DepositAmt = Val(hidRefundAmt.Value)
             DepoChequeDD = Totcollection - (Totrefund + DepositAmt)
 
             If RefundAmt > DepoChequeDD Then

@@ -28,6 +28,9 @@ Public Class RefundTests
         page.Press("btnRefundSave", "txt_refundCash", "400", "txt_refundTotal", "400", "txtRemarks", "Balance returned")
         Assert.Equal({"Refund successful"}, page.Warnings())
         Assert.Equal(400.0, site.Sql("SELECT RFN_CASH FROM RECEIPTREFUND f JOIN RECEIPT r ON r.RC_SLNO = f.RC_SLNO WHERE r.RC_NO = '008001' AND RFC_USERCODE = 'CASHIER' AND RFC_REMARKS = 'Balance returned'"))
+        ' Saving again refunds nothing more.
+        Assert.Contains("Refund amount should not be greater than total collection", page.Press("btnRefundSave", "txt_refundCash", "400", "txt_refundTotal", "400").Warnings().Single())
+        Assert.Equal(1, Refunds("008001"))
         Assert.Equal({"Amount settled/Refund"}, New Browser(site, "CASHIER", "RF1").Press("btnSearch", "txtRecNo", "008001").Warnings())
     End Sub
 
@@ -50,6 +53,7 @@ Public Class RefundTests
         Assert.Equal({"Please enter the amount"}, page.Press("btnRefundSave", "txt_refundTotal", "").Warnings())
         Assert.Equal({"Refund amount should not be greater than total collection:400.00"}, page.Press("btnRefundSave", "txt_refundCash", "500", "txt_refundTotal", "500").Warnings())
         Assert.Equal({"Refund amount should not be less than total collection:400.00"}, page.Press("btnRefundSave", "txt_refundCash", "300", "txt_refundTotal", "300").Warnings())
+        Assert.Equal({"Refund amount should not be less than total collection:400.00"}, page.Press("btnRefundSave", "txt_refundCash", "400", "txt_refundTotal", "four hundred").Warnings())
         Assert.Equal(0, Refunds("008003"))
     End Sub
 
