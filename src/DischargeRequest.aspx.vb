@@ -31,9 +31,9 @@ Partial Class NS_DischargeRequest
             ' Val reads leading digits and returns 0 for blank text. Digit grouping is turned off
             ' so the formatted total can be read back whole by Val on the next line;
             ' Val("1,250.50") would give only 1.
-            txtTTotal.Value = FormatNumber(Val(lblTBill.Text) + Val(lblTExtra.Text), CInt(Val(hdnDecimalVal.Value)), TriState.UseDefault, TriState.UseDefault, TriState.False)
+            txtTTotal.Value = FormatNumber(Val(lblTBill.Text) + Val(lblTExtra.Text), CInt(Val(hdn_decimal.Value)), TriState.UseDefault, TriState.UseDefault, TriState.False)
             ' Must run after the total is set above. Balance is collected minus total, e.g. 500 -
-            ' 320.75 = 179.25. Decimal places come from hdn_decimal here, not hdnDecimalVal.
+            ' 320.75 = 179.25. Decimal places come from hdn_decimal.
             divLbl_TotalBalance.Text = FormatNumber(Val(divLbl_TotalColl.Text) - Val(txtTTotal.Value), CInt(Val(hdn_decimal.Value)), TriState.UseDefault, TriState.UseDefault, TriState.False)
         Catch ex As Exception
             genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")

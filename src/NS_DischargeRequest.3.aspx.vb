@@ -284,6 +284,7 @@ Partial Class NS_DischargeRequest
             ' After a logged exception the function returns False, which is the Boolean default,
             ' so the caller does not load bills.
             genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Error','Failed to load data')", False)
         End Try
 
 
@@ -291,9 +292,9 @@ Partial Class NS_DischargeRequest
 
 
     Protected Sub btnSearch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSearch.Click
+        Dim result As Boolean
         Try
             Dim gen As New GenFunction
-            Dim result As Boolean
 
             ' The entered dates are copied to hidden fields before the lookup.
             hdnRFDate.Value = txtRFDate.Text
@@ -323,9 +324,9 @@ Partial Class NS_DischargeRequest
         Catch ex As Exception
             genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
-        ' This runs even after an exception. It can show the refund button again after BillList
-        ' hid it, whenever the collected text is neither empty nor the literal "0".
-        If divLbl_TotalColl.Text <> "" And divLbl_TotalColl.Text <> "0" Then
+        ' The refund button shows only for a receipt that BillList found open, with a positive
+        ' collection; a missing or settled receipt, or an exception, keeps it hidden.
+        If result AndAlso Val(divLbl_TotalColl.Text) > 0 Then
             RefundButton.Visible = True
         End If
     End Sub

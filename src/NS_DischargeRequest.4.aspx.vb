@@ -144,12 +144,12 @@ Partial Class NS_DischargeRequest
             End If
         End If
         If Not chkWithbills.Checked Then
-            If txtFDate.Text <> "" Or txtTDate.Text <> "" Then
+            If txtFDate.Text <> "" And txtTDate.Text <> "" Then
                 Dim rfd As Date = Nothing
 
                 objGen.ConvertToDate(txtRFDate.Text, rfd, "dd/MM/yyyy")
-                ' When only a from date is entered, ToDate keeps the default minimum date, so this
-                ' check rejects it. A to date on its own always passes.
+                ' The range is checked only when both dates are entered; one date on its own leaves
+                ' that end of the search open.
                 If FromDate > ToDate Then
                     RunScript("ShowError('Warning','From date should not be greater than to date')", False)
                     txtFDate.Focus()

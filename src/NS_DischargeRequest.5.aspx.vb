@@ -30,9 +30,9 @@ Partial Public Class NS_DischargeRequest
     Dim creditamt As Double = 0.0
     Dim transferamt As Double = 0.0
     Try
-      ' CDbl throws on blank text, which the handler catches. The refund button shows only for a
-      ' positive collection.
-      If CDbl(divLbl_TotalColl.Text) > 0 Then
+      ' The refund button shows only for a positive collection. Val reads the blank label of a
+      ' new receipt with bills as 0.
+      If Val(divLbl_TotalColl.Text) > 0 Then
         RefundButton.Visible = True
       Else
         RefundButton.Visible = False
@@ -43,8 +43,9 @@ Partial Public Class NS_DischargeRequest
         ' CommandArgument carries a 1-based row number, so 3 selects Rows(2).
         Dim positionIndex As Integer = Val(CInt(e.CommandArgument.ToString())) - 1
         hidgrdid.Value = "grdBatch_txtPaid_" & positionIndex
-        ' With bills checked, a new receipt master is created first and the row is posted to it.
-        ' Otherwise the row joins the receipt number typed in txtRecNo.
+        ' With bills checked, a new receipt master is made ready here and stored once the row has
+        ' passed its checks, and the row is posted to it. Otherwise the row joins the receipt
+        ' number typed in txtRecNo.
         If chkWithbills.Checked = True Then
           ObjDto.MultiHospitalCode = hdnmhcode.Value
           hdnRecNo.Value = ObjPatBll.GenerateReceiptNo(ObjDto)
@@ -203,15 +204,6 @@ Partial Public Class NS_DischargeRequest
           ObjCdDto.CounterCode = hdnCounterCode.Value
           ObjCdDto.MultiHospitalCode = hdnmhcode.Value
           ObjCdDto.UserCode = CType(Session("UserCode"), String)
-          ObjCdDto = objbll.InsertReceiptMaster(ObjCdDto, Nothing)
-          ' An empty serial means the master insert failed, so no detail row is written without a
-          ' master.
-          If ObjCdDto.RecieptSlno <> "" Then
-            hdnRecSlNo.Value = ObjCdDto.RecieptSlno
-          Else
-            RunScript("ShowError('Error','Receipt Colletion Failed')", False)
-            Exit Sub
-          End If
         Else
           hdnRecNo.Value = txtRecNo.Text
         End If
@@ -235,7 +227,7 @@ Partial Public Class NS_DischargeRequest
             Exit Sub
           End If
 
-          If txtpaidamt.Text <> "0" Or txtWriteOff.Text <> "0" Then
+          If Val(txtpaidamt.Text) <> 0 Or Val(txtWriteOff.Text) <> 0 Then
 
             ' Paid, discount, write-off and rejected together must not exceed the amount due in
             ' column 7. With 1000 due, 800 paid, 100 discount, 50 write-off and 50 rejected, the
@@ -300,7 +292,6 @@ Partial Public Class NS_DischargeRequest
                 genfun.ConvertToDate(divLbl_RecDate.InnerText, ObjReceiptDtldto.RecieptDate, "dd/MM/yyyy")
               End If
 
-              ObjReceiptDtldto.RecieptSlno = hdnRecSlNo.Value
               If txtrejectamt.Text.Trim.Length <> 0 Then
                 ObjReceiptDtldto.RejectedAmount = Format(Val(txtrejectamt.Text), hdndecimal.Value)
               Else
@@ -336,6 +327,18 @@ Partial Public Class NS_DischargeRequest
                   'Do not check for write off limt
                 End If
               End If
+              If chkWithbills.Checked = True Then
+                ObjCdDto = objbll.InsertReceiptMaster(ObjCdDto, Nothing)
+                ' An empty serial means the master insert failed, so no detail row is written without a
+                ' master.
+                If ObjCdDto.RecieptSlno <> "" Then
+                  hdnRecSlNo.Value = ObjCdDto.RecieptSlno
+                Else
+                  RunScript("ShowError('Error','Receipt Colletion Failed')", False)
+                  Exit Sub
+                End If
+              End If
+              ObjReceiptDtldto.RecieptSlno = hdnRecSlNo.Value
               ObjReceiptDtldto.Remarks = txtRemarks.Text
               resp = ObjPatBll.InsertRecieptDetails(ObjReceiptDtldto)
 
@@ -376,8 +379,8 @@ Partial Public Class NS_DischargeRequest
       ' Every Exit Sub above skips this client-side call.
       RunScript("validation();", False)
     Catch ex As Exception
-      ' Exceptions are only logged; the user sees no message.
       genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+      RunScript("ShowError('Error','Error occured cannot save')", False)
     End Try
   End Sub
 

@@ -59,7 +59,7 @@ Partial Public Class NS_DischargeRequest
                                 CType(grdBatch.Rows(iRowCount).FindControl("txtDiscount"), TextBox).Focus()
                                 Exit Sub
                             End If
-                            If Not (spaid.Trim = "0" And sWriteoff.Trim = "0") Then
+                            If Not (Val(spaid) = 0 And Val(sWriteoff) = 0) Then
                                 dScanAmount = Convert.ToDecimal(spaid) + Convert.ToDecimal(sdiscount) + Convert.ToDecimal(sWriteoff) + Convert.ToDecimal(sRejected) + Convert.ToDecimal(sextraAmount)
                                 If Convert.ToDecimal(dScanAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
                                     RunScript("ShowError('Warning','Billed amount cannot greater than <br> amount due')", False)
@@ -121,11 +121,6 @@ Partial Public Class NS_DischargeRequest
                                                 RunScript("ShowError('Warning','WriteOff exceeded')", False)
                                                 Exit Sub
                                             End If
-                                            If Val(spaid) > dciffAmount Then
-                                                RunScript("ShowError('Warning','WriteOff exceeded')", False)
-                                                CType(grdBatch.Rows(iRowCount).FindControl("txtPaid"), TextBox).Focus()
-                                                Exit Sub
-                                            End If
                                             If objRec.Discount > dciffAmount Then
                                                 RunScript("ShowError('Warning','WriteOff exceeded')", False)
                                                 CType(grdBatch.Rows(iRowCount).FindControl("txtDiscount"), TextBox).Focus()
@@ -185,8 +180,8 @@ Partial Public Class NS_DischargeRequest
                     collection.MultiHospitalCode = hdnmhcode.Value
                     collection.UserCode = Session("UserCode")
                     collection.DiscountAuthority = hdnDisAuthority.Value
-                    collection.Discount = FormatNumber(hidTotDiscount.Value, CInt(hdnDecimalVal.Value), , , TriState.False)
-                    collection.PendingAmt = FormatNumber(hidTotPending.Value, CInt(hdnDecimalVal.Value), , , TriState.False)
+                    collection.Discount = FormatNumber(hidTotDiscount.Value, CInt(hdn_decimal.Value), , , TriState.False)
+                    collection.PendingAmt = FormatNumber(hidTotPending.Value, CInt(hdn_decimal.Value), , , TriState.False)
                     collection.receiptDate = Date.Now
                     collection.CustomerCode = hdnCustomerCode.Value.Trim
 
@@ -468,13 +463,9 @@ Partial Public Class NS_DischargeRequest
                     collection.CounterCode = hdnCounterCode.Value
                     collection.MultiHospitalCode = hdnmhcode.Value
                     collection.UserCode = Session("UserCode")
-                    collection = objInsbll.InsertReceiptMaster(collection, Nothing)
-                    If collection.RecieptSlno <> "" Then
-                        hdnRecSlNo.Value = collection.RecieptSlno
-                    Else
-                        RunScript("ShowError('Error','Receipt Colletion Failed')", False)
-                        Exit Sub
-                    End If
+                    ' The receipt is stored below, once its rows have passed their checks; until then
+                    ' it has no serial, and its rows are numbered from the first.
+                    hdnRecSlNo.Value = ""
                 Else
                     hdnRecNo.Value = txtRecNo.Text
                 End If
@@ -599,6 +590,16 @@ Partial Public Class NS_DischargeRequest
                             End If
                         End If
 
+                        If chkWithbills.Checked Then
+                            collection = objInsbll.InsertReceiptMaster(collection, Nothing)
+                            If collection.RecieptSlno <> "" Then
+                                hdnRecSlNo.Value = collection.RecieptSlno
+                            Else
+                                RunScript("ShowError('Error','Receipt Colletion Failed')", False)
+                                Exit Sub
+                            End If
+                            lst.ForEach(Sub(item) item.RecieptSlno = hdnRecSlNo.Value)
+                        End If
                         objInsDTO.ReceiptItemsList = lst
                         CollectionResponse = objInsbll.InsertAllRecieptDetails(objInsDTO, "T")
 
@@ -632,9 +633,9 @@ Partial Public Class NS_DischargeRequest
                     collection.MultiHospitalCode = hdnmhcode.Value
                     collection.UserCode = Session("UserCode")
                     collection.DiscountAuthority = hdnDisAuthority.Value
-                    collection.Discount = FormatNumber(hidTotDiscount.Value, CInt(hdnDecimalVal.Value), , , TriState.False)
-                    collection.DisputAmount = FormatNumber(hidTotWriteOff.Value, CInt(hdnDecimalVal.Value), , , TriState.False)
-                    collection.PendingAmt = FormatNumber(hidTotPending.Value, CInt(hdnDecimalVal.Value), , , TriState.False)
+                    collection.Discount = FormatNumber(hidTotDiscount.Value, CInt(hdn_decimal.Value), , , TriState.False)
+                    collection.DisputAmount = FormatNumber(hidTotWriteOff.Value, CInt(hdn_decimal.Value), , , TriState.False)
+                    collection.PendingAmt = FormatNumber(hidTotPending.Value, CInt(hdn_decimal.Value), , , TriState.False)
                     collection.receiptDate = Date.Now
                     collection.CustomerCode = hdnCustomerCode.Value.Trim
 
@@ -760,6 +761,7 @@ Partial Public Class NS_DischargeRequest
             End If
         Catch ex As Exception
             objGen.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Error','Error occured cannot save')", False)
         End Try
     End Sub
 

@@ -90,22 +90,26 @@ Public Class LookupTests
         Assert.Equal({"From date should not be greater than to date"}, page.Open().Press("btnSearch", "txtRecNo", "007304", "txtRFDate", Shown(0), "txtRTDate", Shown(-1)).Warnings())
         Assert.Equal({"Enter valid from date"}, page.Open().Press("btnSearch", "txtRecNo", "007304", "txtRFDate", "").Warnings())
         Assert.Equal({"Receipt not found/cancelled/refunded"}, page.Open().Press("btnSearch", "txtRecNo", "007399").Warnings())
+        Assert.DoesNotContain("id=""RefundButton""", page.Html)
         Assert.Equal({"Receipt not found/cancelled/refunded"}, page.Open().Press("btnSearch", "txtRecNo", "007305").Warnings())
         Assert.Equal({"Receipt not found/cancelled/refunded"}, page.Open().Press("btnSearch", "txtRecNo", "007306").Warnings())
         Assert.Equal({"Amount settled."}, page.Open().Press("btnSearch", "txtRecNo", "007304").Warnings())
+        Assert.DoesNotContain("id=""RefundButton""", page.Html)
         Assert.Empty(page.Bills())
     End Sub
 
     <Fact>
     Public Sub PagingKeepsTheRows()
         AddCustomer(site, "LKC5", "Paging Health")
-        AddReceipt(site, "007307", "LKC5", "LK5", 1000)
+        AddSettled(site, AddReceipt(site, "007307", "LKC5", "LK5", 1000), "OP", "730599", 10.5D)
         For i As Integer = 1 To 51
             AddBill(site, "OP", (730500 + i).ToString(), -60 + i, 10, "LKC5", "LK5")
         Next
         Dim page As Browser = New Browser(site, "CASHIER", "LK5").Press("btnSearch", "txtRecNo", "007307")
         Assert.Equal(50, page.Bills().Count)
         Assert.Equal({"730551"}, page.Raise("grdBatch", "Page$2").Bills().Keys)
+        Assert.Equal("10.50", page.Value("txtTTotal"))
+        Assert.Equal("989.50", page.Text("divLbl_TotalBalance"))
         Assert.Equal(50, page.Raise("grdBatch", "Page$1").Bills().Count)
     End Sub
 

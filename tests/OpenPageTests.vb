@@ -20,6 +20,8 @@ Public Class OpenPageTests
         Assert.Equal(Shown(0), page.Value("txtRTDate"))
         Assert.Equal(Shown(0), page.Value("txtRecDate"))
         Assert.Equal("Credit Bill Settlement", page.Text("divtitle"))
+        ' The page's script is handed the admission date under its own name.
+        Assert.Contains("&AdmitDate=' + '2026-12-01", New Browser(site, "OPENER", "OPEN1").Open("?DoCode=DR7&AdmitDate=2026-12-01").Html)
     End Sub
 
     <Fact>

@@ -116,11 +116,11 @@ Public Class SaveTests
         Dim page As Browser = New Browser(site, "CASHIER", "SV6").Open()
         page.Press("btnSearchBill", "hdnCustomerCode", "SVC6")
         ' The page's script keeps the totals of the rows in these hidden fields.
-        page.Raise("btSave", "", Zeros(2, Browser.Row(0, "txtWriteOff"), "50", "hidTotWriteOff", "50", "hidTotDiscount", "0", "hidTotPending", "0"))
+        page.Raise("btSave", "", Zeros(2, Browser.Row(0, "txtWriteOff"), "50.5", "hidTotWriteOff", "50.5", "hidTotDiscount", "0", "hidTotPending", "0"))
         Assert.Contains("ShowSuccess();", page.Html)
-        Assert.Equal("000001|50.0", Detail("960101", "r.RC_NO || '|' || d.RDN_WRITEOFF"))
+        Assert.Equal("000001|50.5|50.5", Detail("960101", "r.RC_NO || '|' || d.RDN_WRITEOFF || '|' || r.RCN_DISPUTE"))
         Assert.Null(Detail("960102", "d.RD_SLNO"))
-        Assert.Equal(New Dictionary(Of String, String) From {{"960101", "250.00"}, {"960102", "100.00"}},
+        Assert.Equal(New Dictionary(Of String, String) From {{"960101", "249.50"}, {"960102", "100.00"}},
                      page.Press("btnSearchBill", "hdnCustomerCode", "SVC6").Bills())
     End Sub
 
@@ -137,7 +137,17 @@ Public Class SaveTests
         Assert.Equal({"Select any counter"}, save({"hdnCounterCode", "", "txtCash", "500"}))
         Assert.Equal({"Enter cheque date"}, save({"txtCheque", "500", "txtChequeNo", "CQ7"}))
         Assert.Equal({"Credit card expired"}, save({"txtCheque", "", "txtCredit", "500", "txtAccNo", "A N Other", "txtChequeNo", "4111", "txtChequeDate", Shown(-1)}))
+        ' A row's own faults stop the save before the receipt is stored.
+        Assert.Equal({"Discount is not allowed in this receipt #"}, save({"txtCredit", "", "txtCash", "500", Browser.Row(0, "txtDiscount"), "10"}))
+        Assert.Equal({"Error occured cannot save"}, save({"txtCash", "500", Browser.Row(0, "txtDiscount"), "0", Browser.Row(0, "txtReject"), "x"}))
+        Assert.Equal({"Billed amount cannot greater than <br> amount due"},
+                     page.Press(Browser.Row(0, "btnSave.x"), Browser.Row(0, "btnSave.y"), "1", "chkWithbills", "on", "hdnCounterCode", "CSV7", "hdntotalamt", "600",
+                                "txtRecDate", Shown(0), "txtCash", "600", Browser.Row(0, "txtReject"), "0", Browser.Row(0, "txtPaid"), "600").Warnings())
         Assert.Equal(0, Stored("SV7"))
+        ' Put right, the row's own Save stores the receipt and the row together.
+        page.Press(Browser.Row(0, "btnSave.x"), Browser.Row(0, "btnSave.y"), "1", "hdntotalamt", "500", "txtCash", "500", Browser.Row(0, "txtPaid"), "500")
+        Assert.Contains("ShowPrintDialog();", page.Html)
+        Assert.Equal("000001|500.0|CSV7", Detail("970101", "r.RC_NO || '|' || d.RDN_NETAMOUNT || '|' || r.CN_CODE"))
     End Sub
 
     <Fact>
@@ -170,6 +180,11 @@ Public Class SaveTests
             page = New Browser(site, "TRUSTED", "SV9").Press("btnSearch", "txtRecNo", "009901")
             page.Raise("btSave", "", Zeros(1, Browser.Row(0, "txtWriteOff"), "150"))
             Assert.Equal(150.0, Detail("990101", "d.RDN_WRITEOFF"))
+            ' The limit is on write-offs: in Mode W a payment above it is taken.
+            page = New Browser(site, "LIMITED", "SV9").Open("?Mode=W&RecNo=009901")
+            page.Raise("btSave", "", Zeros(1, Browser.Row(0, "txtPaid"), "150", Browser.Row(0, "txtWriteOff"), "50"))
+            Assert.Contains("ShowSuccess();", page.Html)
+            Assert.Equal(150.0, site.Sql("SELECT RDN_NETAMOUNT FROM RECEIPTDETAIL WHERE OPC_SLNO = '990101' AND RDN_WRITEOFF = 50"))
         Finally
             site.Sql("UPDATE HOSPITAL SET HS_HOC = 'N'")
         End Try

@@ -311,7 +311,7 @@ Partial Public Class insurance_acknowledgedbatchprocessing_aspx
         __w.Write("' + '&DoCode=' + '")
         __w.Write(System.Web.HttpUtility.JavaScriptStringEncode(Request("DoCode")))
         __w.Write("' + '&AdmitDate=' + '")
-        __w.Write(System.Web.HttpUtility.JavaScriptStringEncode(Request("DoCode")))
+        __w.Write(System.Web.HttpUtility.JavaScriptStringEncode(Request("AdmitDate")))
         Me.WriteUTF8ResourceString(__w, 58095, 34343, True)
         __w.Write(System.Web.HttpUtility.JavaScriptStringEncode(Request("TDSEdit")))
         Me.WriteUTF8ResourceString(__w, 92438, 587, True)
