@@ -463,8 +463,8 @@ Partial Public Class NS_DischargeRequest
                     collection.CounterCode = hdnCounterCode.Value
                     collection.MultiHospitalCode = hdnmhcode.Value
                     collection.UserCode = Session("UserCode")
-                    ' The receipt is stored below, once its rows have passed their checks; until then
-                    ' it has no serial, and its rows are numbered from the first.
+                    ' The receipt is stored below together with its rows, once they have passed their
+                    ' checks; until then it has no serial, and its rows are numbered from the first.
                     hdnRecSlNo.Value = ""
                 Else
                     hdnRecNo.Value = txtRecNo.Text
@@ -590,18 +590,13 @@ Partial Public Class NS_DischargeRequest
                             End If
                         End If
 
-                        If chkWithbills.Checked Then
-                            collection = objInsbll.InsertReceiptMaster(collection, Nothing)
-                            If collection.RecieptSlno <> "" Then
-                                hdnRecSlNo.Value = collection.RecieptSlno
-                            Else
-                                RunScript("ShowError('Error','Receipt Colletion Failed')", False)
-                                Exit Sub
-                            End If
-                            lst.ForEach(Sub(item) item.RecieptSlno = hdnRecSlNo.Value)
-                        End If
                         objInsDTO.ReceiptItemsList = lst
-                        CollectionResponse = objInsbll.InsertAllRecieptDetails(objInsDTO, "T")
+                        If chkWithbills.Checked Then
+                            CollectionResponse = objInsbll.InsertAllReciept(collection, objInsDTO, "T", Nothing)
+                            If CollectionResponse Then hdnRecSlNo.Value = collection.RecieptSlno
+                        Else
+                            CollectionResponse = objInsbll.InsertAllRecieptDetails(objInsDTO, "T")
+                        End If
 
                         If CollectionResponse = True Then
                             If Not chkWithbills.Checked Then
