@@ -25,8 +25,7 @@ Partial Class NS_DischargeRequest
             grdBatch.PageIndex = e.NewPageIndex
             ' Paging posts back without the data, so the rows are rebound from the table kept in
             ' ViewState.
-            Dim dtBinded As DataTable = CType(ViewState("BindedData"), DataTable)
-            grdBatch.DataSource = dtBinded
+            grdBatch.DataSource = ViewState("BindedData")
             grdBatch.DataBind()
             ' Val reads leading digits and returns 0 for blank text. Digit grouping is turned off
             ' so the formatted total can be read back whole by Val on the next line;

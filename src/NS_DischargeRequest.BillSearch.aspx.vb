@@ -13,9 +13,7 @@ Partial Class NS_DischargeRequest
         Dim ipcoll As Boolean = True
         Dim opcoll As Boolean = True
         Dim paycoll As Boolean = True
-        Dim opdt As New DataTable
         Dim ipdt As New DataTable
-        Dim strtvalue As String
         Dim txt As System.Web.UI.WebControls.TextBox
         Dim ToDate As Date = Nothing
         Dim FromDate As Date = Nothing
@@ -145,9 +143,6 @@ Partial Class NS_DischargeRequest
         End If
         If Not chkWithbills.Checked Then
             If txtFDate.Text <> "" And txtTDate.Text <> "" Then
-                Dim rfd As Date = Nothing
-
-                objGen.ConvertToDate(txtRFDate.Text, rfd, "dd/MM/yyyy")
                 ' The range is checked only when both dates are entered; one date on its own leaves
                 ' that end of the search open.
                 If FromDate > ToDate Then
@@ -263,7 +258,6 @@ Partial Class NS_DischargeRequest
                 lbldueamt.Text = FormatNumber(Val(lbldueamt.Text) + Val(ipdt.Rows(i).Item("DUEAMOUNT").ToString), Val(hdn_decimal.Value), TriState.UseDefault, TriState.UseDefault, TriState.False)
             Next
             divtotal.Style.Item("display") = "normal"
-            Dim objGenTotal As New GenFunction
             ' Keep the plain numeric total here, because the next lines prefix the label with
             ' caption text and Val can no longer read it.
             totstr = FormatNumber(Val(lbldueamt.Text), Val(hdn_decimal.Value), TriState.UseDefault, TriState.UseDefault, TriState.False)
@@ -272,7 +266,6 @@ Partial Class NS_DischargeRequest
             ' In write-off mode the whole due total is set as the write-off, and bill, discount,
             ' pending, extra and TDS are zeroed. Each hidden field mirrors its label.
             If Request.QueryString("Mode") = "W" Then
-                strtvalue = FormatNumber(totstr, hdn_decimal.Value, TriState.UseDefault, TriState.UseDefault, TriState.False)
                 lblTBill.Text = FormatNumber(0, hdn_decimal.Value, TriState.UseDefault, TriState.UseDefault, TriState.False)
                 lblTDiscount.Text = FormatNumber(0, hdn_decimal.Value, TriState.UseDefault, TriState.UseDefault, TriState.False)
                 hidTotDiscount.Value = FormatNumber(0, hdn_decimal.Value, TriState.UseDefault, TriState.UseDefault, TriState.False)

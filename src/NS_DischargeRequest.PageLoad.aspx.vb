@@ -24,15 +24,11 @@ Partial Public Class NS_DischargeRequest
 
         Dim ins As New InsuranceBLL
         Dim EClaimBLL As New EClaimBLL
-        Dim criteria As Criteria
         Dim c_Dt As New DataTable
-        Dim dtoBase As DTO
-        Dim gf As GenFunction
 
         Dim HospitalDto As New HospitalDto
         Dim HospitalBLL As New HospitalBLL
         Dim criteria1 As New Criteria
-        Dim dtoBase1 As New DTO
         HospitalDto = HospitalBLL.Retrieve(criteria1)(0)
         decimalCount = Convert.ToDecimal(HospitalDto.HospitalDecimal)
 
@@ -103,7 +99,6 @@ Partial Public Class NS_DischargeRequest
                         Session("InsCounter") = c_Dt.Rows(0).Item("CNC_DESC")
                         Session("InsCounterCode") = c_Dt.Rows(0).Item("CN_CODE")
                     Else
-                        Dim strcounter As String = lblCounter.Text
                         If lblCounter.Text = "Select Counter" Then
                             RunScript("SelectCounter('" & hdnmhcode.Value & "');", False)
 
@@ -179,7 +174,7 @@ Partial Public Class NS_DischargeRequest
                 chkWithbills.Disabled = True
                 btnSearch_Click(sender, e)
             Else
-                Dim strRcptNo, strRecvDate, strmhcode As String
+                Dim strRcptNo, strRecvDate As String
                 strRcptNo = Request("receiptno")
                 strRecvDate = Request("rdte")
 
@@ -260,8 +255,6 @@ Partial Public Class NS_DischargeRequest
 
         hdnDecimalVal.Value = FormatNumber(0, hdn_decimal.Value)
 
-        'Bogus using...only for fire code analysis flaging
-        gf = New GenFunction
         RunScript("DatePickerDesign();defaultvalue();", False)
 
         SetPager()

@@ -22,7 +22,6 @@ Partial Class NS_DischargeRequest
         Dim dt As New DataTable
         Dim dtmulti As DataTable = New IndentBLL().GetMultiHospitalList("", "", "")
         Dim counterstring As New StringBuilder
-        counterstring.Append("")
 
         Try
 
@@ -31,8 +30,6 @@ Partial Class NS_DischargeRequest
 
             dt = objins.GetCounters("" & sMhCode & "")
 
-            Dim ClinicString As String = ""
-            Dim validclinic As Integer = 0
 
             If eClaimBLL.GetMultihosp() = "Y" Then
                 If dtmulti.Rows.Count > 0 Then
@@ -295,7 +292,6 @@ Partial Class NS_DischargeRequest
     End Function
 
     Protected Sub RefundButton_Click(sender As Object, e As EventArgs) Handles RefundButton.Click
-        Dim objGn As New GenFunction
         grdBatch.Visible = False
         lblbillcount.Visible = False
         lbldueamt.Visible = False
@@ -310,7 +306,6 @@ Partial Class NS_DischargeRequest
 
     End Sub
     Protected Sub btnRefundClose_Click(sender As Object, e As EventArgs) Handles btnRefundClose.Click
-        Dim objGn As New GenFunction
 
         txt_refundCash.Text = ""
         txt_refunCheck.Text = ""
@@ -356,12 +351,10 @@ Partial Class NS_DischargeRequest
         Dim DD As Double
         Dim Credit As Double
         Dim NeftTransfer As Double
-        Dim Bp_Code As String
 
         Dim RefundAmt As Double = 0.0
         Dim Totcollection As Decimal
         Dim Totrefund As Decimal
-        Dim TotDepositWitholdAmt As Decimal
         DepoChequeDD = 0.0
         Dim intvalid As Integer = 0
         Dim DepositAmt As Decimal = 0.0
@@ -452,9 +445,7 @@ Partial Class NS_DischargeRequest
         End If
 
         If cheque > 0 Or DD > 0 Then
-            Bp_Code = objcollectiondetail.GetbankpaymentCredit_DD
-
-            objcol.Bp_code = Bp_Code
+            objcol.Bp_code = objcollectiondetail.GetbankpaymentCredit_DD
             objcol.ins_Banktranstype = "D"
         End If
 
@@ -471,7 +462,6 @@ Partial Class NS_DischargeRequest
         objcol.CounterCode = hdnCounterCode.Value
         objcol.MultiHospitalCode = hdnmhcode.Value
         objcol.UserCode = Session("UserCode")
-        Dim RecSlno As String = hdnRecSlNo.Value
         objcol.RecieptSlno = hdnRecSlNo.Value
 
 

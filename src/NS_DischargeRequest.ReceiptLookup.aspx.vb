@@ -61,11 +61,9 @@ Partial Class NS_DischargeRequest
     Private Function BillList(ByVal FDate As String, ByVal TDate As String, ByVal receiptno As String) As Boolean
         Dim InsuraceBLL As New InsuranceBLL
         Dim dt As New DataTable
-        Dim dt1 As New DataTable
         Dim objGen As New GenFunction
         Dim frmDate, toDate As Date
         Dim ind As Boolean
-        Dim FinYearSttMonth As Integer
         Dim recnolen As Integer = receiptno.Trim().Length
         ind = False
         If recnolen = 0 Then
@@ -107,10 +105,6 @@ Partial Class NS_DischargeRequest
 
             Return False
         End If
-        Dim bizIndentBLL As New IndentBLL()
-        Dim hospitalSettings As New IndentHospitalSettingsDto()
-        hospitalSettings = bizIndentBLL.GetHospitalSettings()
-        FinYearSttMonth = hospitalSettings.FinYearStartingMonth
         Try
             dt = InsuraceBLL.GetRecieptDetails(frmDate, toDate, receiptno, "", hdnmhcode.Value)
 
@@ -207,7 +201,6 @@ Partial Class NS_DischargeRequest
                     RunScript("$('#btnAttachment').addClass('NotifyDot');")
                 End If
 
-                dt2 = New DataTable
                 ' Totals are looked up by the receipt serial number stored just above, not by the
                 ' receipt text.
                 dt2 = InsuraceBLL.GetTotalAmountByRecieptNo(hdnRecSlNo.Value)
@@ -294,8 +287,6 @@ Partial Class NS_DischargeRequest
     Protected Sub btnSearch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSearch.Click
         Dim result As Boolean
         Try
-            Dim gen As New GenFunction
-
             ' The entered dates are copied to hidden fields before the lookup.
             hdnRFDate.Value = txtRFDate.Text
             hdnRTDate.Value = txtRTDate.Text

@@ -152,9 +152,7 @@ Partial Public Class NS_DischargeRequest
           ' A cheque or DD amount takes the bank payment code for credit/DD with transaction type
           ' "D".
           If cheque > 0 Or chequeddamt > 0 Then
-            Dim CRID As String
-            CRID = objbll.GetbankpaymentCredit_DD()
-            ObjCdDto.Bp_code = CRID
+            ObjCdDto.Bp_code = objbll.GetbankpaymentCredit_DD()
             ObjCdDto.ins_Banktranstype = "D"
           End If
           ObjCdDto.AccountNo = txtAccNo.Text
@@ -233,8 +231,6 @@ Partial Public Class NS_DischargeRequest
             ' column 7. With 1000 due, 800 paid, 100 discount, 50 write-off and 50 rejected, the
             ' total of 1000 passes; one more rupee of any part is refused.
             paidamt = Convert.ToDecimal(txtpaidamt.Text) + Convert.ToDecimal(txtDiscount.Text) + Convert.ToDecimal(txtWriteOff.Text) + Convert.ToDecimal(txtrejectamt.Text)
-            Dim billamt As String
-            billamt = grdBatch.Rows(grdindex).Cells(7).Text
             If Convert.ToDecimal(paidamt) <= Convert.ToDecimal(grdBatch.Rows(grdindex).Cells(7).Text) Then
               ' Against an existing receipt, the row cannot take more than the receipt collected.
               ' A new receipt is checked against its own total earlier.

@@ -10,10 +10,8 @@ Partial Public Class NS_DischargeRequest
         Dim objDto As DTO
         Dim objInsbll As New InsuranceBLL
         Dim lst As List(Of ReceiptDetailsDto)
-        Dim objInsDTO As New InsuranceDto, objPatientChargesDTO As New InsuranceDto
+        Dim objInsDTO As New InsuranceDto
         lst = New List(Of ReceiptDetailsDto)
-        Dim ass As New ArrayList
-        Dim numval As New ArrayList
         Dim dTransferAmount, dScanAmount, dCashAmount, dChequeAmount, dCreditAmount, dDDAmount As Double
         Dim objGen As New GenFunction
         dScanAmount = 0
@@ -207,7 +205,6 @@ Partial Public Class NS_DischargeRequest
                                 End If
                                 objRec.Order = iReceiptOrder
                                 dScanAmount = Convert.ToDecimal(txtpdiscount1.Text) + Convert.ToDecimal(txtpwriteoff1.Text)
-                                Dim dBillamount As String = grdBatch.Rows(iRowCount).Cells(7).Text
                                 If Convert.ToDecimal(dScanAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
                                     RunScript("ShowError('Warning','Collected amount cannot be greater than  <br> pending amount ')", False)
                                     grdBatch.Rows(iRowCount).FindControl("txtDiscount").Focus()
@@ -412,9 +409,7 @@ Partial Public Class NS_DischargeRequest
                         collection.ChequeOrDdNo = txtChequeNo.Text
                     End If
                     If dChequeAmount > 0 Or dDDAmount > 0 Then
-                        Dim bp_code As String
-                        bp_code = objInsbll.GetbankpaymentCredit_DD()
-                        collection.Bp_code = bp_code
+                        collection.Bp_code = objInsbll.GetbankpaymentCredit_DD()
                         collection.ins_Banktranstype = "D"
                     End If
                     collection.AccountNo = txtAccNo.Text
@@ -441,8 +436,7 @@ Partial Public Class NS_DischargeRequest
                     End If
 
                     If ddlSwipe.SelectedIndex > 0 Then
-                        Dim strswipcode As String = ddlSwipe.SelectedValue.ToString()
-                        Dim arrString() As String = strswipcode.Split(",")
+                        Dim arrString() As String = ddlSwipe.SelectedValue.Split(",")
                         If arrString.Length > 0 Then
                             If arrString(1) <> "" Then
                                 collection.creditCardswipe_code = arrString(1)
@@ -496,7 +490,6 @@ Partial Public Class NS_DischargeRequest
                                 End If
                                 objRec.Order = iReceiptOrder
                                 dScanAmount = Convert.ToDecimal(txtpaid1.Text) + Convert.ToDecimal(txtpdiscount1.Text) + Convert.ToDecimal(txtpwriteoff1.Text) + Convert.ToDecimal(txtreject1.Text)
-                                Dim dBillamount As String = grdBatch.Rows(iRowCount).Cells(7).Text
                                 If Convert.ToDecimal(dScanAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
                                     RunScript("ShowError('Warning','Billed amount cannot greater than <br> amount due')", False)
                                     Exit Sub
@@ -654,7 +647,6 @@ Partial Public Class NS_DischargeRequest
                                 End If
                                 objRec.Order = iReceiptOrder
                                 dScanAmount = Convert.ToDecimal(txtpdiscount1.Text) + Convert.ToDecimal(txtpwriteoff1.Text)
-                                Dim dBillamount As String = grdBatch.Rows(iRowCount).Cells(7).Text
                                 If Convert.ToDecimal(dScanAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
                                     RunScript("ShowError('Warning','Collected amount cannot be greater than  <br> pending amount ')", False)
                                     grdBatch.Rows(iRowCount).FindControl("txtDiscount").Focus()
