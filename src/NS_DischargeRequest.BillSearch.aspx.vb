@@ -8,12 +8,12 @@ Partial Class NS_DischargeRequest
     Protected Sub btnSearchBill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchBill.Click
 
         Dim objGen As New GenFunction
-        Dim objbt As New InsuranceBLL
-        Dim primcoll As Boolean = True
+        Dim objins As New InsuranceBLL
+        Dim billingcoll As Boolean = True
         Dim ipcoll As Boolean = True
         Dim opcoll As Boolean = True
-        Dim paycoll As Boolean = True
-        Dim ipdt As New DataTable
+        Dim pharmacycoll As Boolean = True
+        Dim dtBills As New DataTable
         Dim txt As System.Web.UI.WebControls.TextBox
         Dim ToDate As Date = Nothing
         Dim FromDate As Date = Nothing
@@ -37,14 +37,14 @@ Partial Class NS_DischargeRequest
             ipcoll = False
         End If
         If chkParmacy.Checked = True Then
-            paycoll = True
+            pharmacycoll = True
         Else
-            paycoll = False
+            pharmacycoll = False
         End If
         If chkBilling.Checked = True Then
-            primcoll = True
+            billingcoll = True
         Else
-            primcoll = False
+            billingcoll = False
         End If
         If chkVerBillOnly.Checked = True Then
             hdnverifybills.Value = "Verified"
@@ -111,7 +111,7 @@ Partial Class NS_DischargeRequest
 
             ' At least one module is required only for a bill-number search. The other search
             ' types run even with every module unchecked.
-            If (Not opcoll) And (Not ipcoll) And (Not paycoll) And (Not primcoll) Then
+            If (Not opcoll) And (Not ipcoll) And (Not pharmacycoll) And (Not billingcoll) Then
                 RunScript("ShowError('Warning','Please select any modules')", False)
                 chkOp.Focus()
                 Exit Sub
@@ -167,101 +167,101 @@ Partial Class NS_DischargeRequest
         End If
         ' Unverified searches go to GetPendingBills and verified ones to GetPendingClaims. For
         ' claims, which arguments are filled depends on whether a batch number, search text, both
-        ' or neither were given. A ddlSearch value matching no branch leaves ipdt empty and takes
+        ' or neither were given. A ddlSearch value matching no branch leaves dtBills empty and takes
         ' the no-rows path.
         If chkVerBillOnly.Checked = False Then
             If ddlSearch.SelectedValue = "BillNo" Then
-                ipdt = objbt.GetPendingBills(hdnmhcode.Value, FromDate, ToDate, hdnPatientNo.Value, "", txtSearch.Text.Trim, opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
+                dtBills = objins.GetPendingBills(hdnmhcode.Value, FromDate, ToDate, hdnPatientNo.Value, "", txtSearch.Text.Trim, opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
 
             ElseIf ddlSearch.SelectedValue = "PatientNo" Then
                 Dim objPat As New Cylaza.Sysatro.CAS.Domain.PatientBLL
                 ' The converted patient number is written back into the box so the query and the
                 ' displayed value match.
                 txtSearch.Text = objPat.PatientNumberConvert(txtSearch.Text.Trim)
-                ipdt = objbt.GetPendingBills(hdnmhcode.Value, FromDate, ToDate, txtSearch.Text.Trim, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
+                dtBills = objins.GetPendingBills(hdnmhcode.Value, FromDate, ToDate, txtSearch.Text.Trim, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
 
             ElseIf ddlSearch.SelectedValue = "PatientName" Then
-                ipdt = objbt.GetPendingBills(hdnmhcode.Value, FromDate, ToDate, hdnPatientNo.Value, txtSearch.Text.Trim, "", opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
+                dtBills = objins.GetPendingBills(hdnmhcode.Value, FromDate, ToDate, hdnPatientNo.Value, txtSearch.Text.Trim, "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
 
             ElseIf ddlSearch.SelectedValue = "ClaimNo" Then
-                ipdt = objbt.GetPendingBills(hdnmhcode.Value, FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, txtSearch.Text.Trim)
+                dtBills = objins.GetPendingBills(hdnmhcode.Value, FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, txtSearch.Text.Trim)
 
             End If
         Else
             If ddlSearch.SelectedValue = "BillNo" Then
                 If txtBatcNo.Text.Trim.Length > 0 And txtSearch.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, hdnPatientNo.Value, "", FromDate, ToDate, "", "", txtSearch.Text.Trim, opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, hdnPatientNo.Value, "", FromDate, ToDate, "", "", txtSearch.Text.Trim, opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
                 ElseIf txtBatcNo.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, hdnPatientNo.Value, "", FromDate, ToDate, "", "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, hdnPatientNo.Value, "", FromDate, ToDate, "", "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
                 ElseIf txtSearch.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, hdnPatientNo.Value, "", FromDate, ToDate, "", "", txtSearch.Text.Trim, opcoll, ipcoll, paycoll, primcoll, "BP", "", "", hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, hdnPatientNo.Value, "", FromDate, ToDate, "", "", txtSearch.Text.Trim, opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", "", hdnCustomerCode.Value, "")
                 Else
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, hdnPatientNo.Value, "", FromDate, ToDate, "", "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", "", hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, hdnPatientNo.Value, "", FromDate, ToDate, "", "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", "", hdnCustomerCode.Value, "")
                     ' Only the claim search with neither batch nor bill number drops rows whose
                     ' DUEAMOUNT is zero or less. The other claim and bill searches return
                     ' unfiltered. ToTable gives a new table that holds only the filtered rows.
-                    ipdt.DefaultView.RowFilter = "DUEAMOUNT > 0 "
-                    ipdt = ipdt.DefaultView.ToTable
+                    dtBills.DefaultView.RowFilter = "DUEAMOUNT > 0 "
+                    dtBills = dtBills.DefaultView.ToTable
                 End If
             ElseIf ddlSearch.SelectedValue = "PatientNo" Then
                 Dim objPat As New Cylaza.Sysatro.CAS.Domain.PatientBLL
                 txtSearch.Text = objPat.PatientNumberConvert(txtSearch.Text.Trim)
                 If txtBatcNo.Text.Trim.Length > 0 And txtSearch.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, txtSearch.Text.Trim, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, txtSearch.Text.Trim, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
                 ElseIf txtBatcNo.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
                 ElseIf txtSearch.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, txtSearch.Text.Trim, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", "", hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, txtSearch.Text.Trim, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", "", hdnCustomerCode.Value, "")
                 Else
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", "", hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", "", hdnCustomerCode.Value, "")
                 End If
             ElseIf ddlSearch.SelectedValue = "PatientName" Then
                 If txtBatcNo.Text.Trim.Length > 0 And txtSearch.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, txtSearch.Text.Trim, "", opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, txtSearch.Text.Trim, "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
                 ElseIf txtBatcNo.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
                 ElseIf txtSearch.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, txtSearch.Text.Trim, "", opcoll, ipcoll, paycoll, primcoll, "BP", "", "", hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, txtSearch.Text.Trim, "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", "", hdnCustomerCode.Value, "")
                 Else
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", "", hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", "", hdnCustomerCode.Value, "")
                 End If
             ElseIf ddlSearch.SelectedValue = "ClaimNo" Then
                 If txtBatcNo.Text.Trim.Length > 0 And txtSearch.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, txtSearch.Text.Trim)
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, txtSearch.Text.Trim)
                 ElseIf txtBatcNo.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", txtBatcNo.Text.Trim, hdnCustomerCode.Value, "")
                 ElseIf txtSearch.Text.Trim.Length > 0 Then
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", "", hdnCustomerCode.Value, txtSearch.Text.Trim)
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", "", hdnCustomerCode.Value, txtSearch.Text.Trim)
                 Else
-                    ipdt = objbt.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, paycoll, primcoll, "BP", "", "", hdnCustomerCode.Value, "")
+                    dtBills = objins.GetPendingClaims(hdnmhcode.Value, "", "", FromDate, ToDate, hdnPatientNo.Value, "", "", opcoll, ipcoll, pharmacycoll, billingcoll, "BP", "", "", hdnCustomerCode.Value, "")
 
                 End If
             End If
         End If
 
 
-        If ipdt.Rows.Count > 0 Then
+        If dtBills.Rows.Count > 0 Then
             ' SLNO is inserted as the first column and numbered from 1. Writeoff is added empty
             ' for the grid to bind against.
-            ipdt.Columns.Add("SLNO").SetOrdinal(0)
-            ipdt.Columns.Add("Writeoff")
+            dtBills.Columns.Add("SLNO").SetOrdinal(0)
+            dtBills.Columns.Add("Writeoff")
             Dim totstr As String
             Dim i As Integer = 0
             ' Reset the label so that a total from an earlier search does not carry into this one.
             lbldueamt.Text = ""
-            For i = 0 To ipdt.Rows.Count - 1
-                ipdt.Rows(i).Item("SLNO") = i + 1
+            For i = 0 To dtBills.Rows.Count - 1
+                dtBills.Rows(i).Item("SLNO") = i + 1
                 ' The running total is kept as label text and parsed back with Val on every row.
                 ' Digit grouping is off (TriState.False) because Val stops at a comma: "1,234.00"
                 ' would read as 1. With 2 decimals, "1234.50" plus a due amount of 10 gives
                 ' "1244.50". Each step is rounded to hdn_decimal places.
-                lbldueamt.Text = FormatNumber(Val(lbldueamt.Text) + Val(ipdt.Rows(i).Item("DUEAMOUNT").ToString), Val(hdn_decimal.Value), TriState.UseDefault, TriState.UseDefault, TriState.False)
+                lbldueamt.Text = FormatNumber(Val(lbldueamt.Text) + Val(dtBills.Rows(i).Item("DUEAMOUNT").ToString), Val(hdn_decimal.Value), TriState.UseDefault, TriState.UseDefault, TriState.False)
             Next
             divtotal.Style.Item("display") = "normal"
             ' Keep the plain numeric total here, because the next lines prefix the label with
             ' caption text and Val can no longer read it.
             totstr = FormatNumber(Val(lbldueamt.Text), Val(hdn_decimal.Value), TriState.UseDefault, TriState.UseDefault, TriState.False)
-            lblbillcount.Text = "Total Bills : " & ipdt.Rows.Count
+            lblbillcount.Text = "Total Bills : " & dtBills.Rows.Count
             lbldueamt.Text = "Total Due Amount : " & FormatNumber(Val(lbldueamt.Text), Val(hdn_decimal.Value), TriState.UseDefault, TriState.UseDefault, TriState.False)
             ' In write-off mode the whole due total is set as the write-off, and bill, discount,
             ' pending, extra and TDS are zeroed. Each hidden field mirrors its label.
@@ -282,8 +282,8 @@ Partial Class NS_DischargeRequest
             End If
             ' The table is kept in view state for later postbacks. Its size grows with the number
             ' of rows returned.
-            ViewState("BindedData") = ipdt
-            grdBatch.DataSource = ipdt
+            ViewState("BindedData") = dtBills
+            grdBatch.DataSource = dtBills
             grdBatch.DataBind()
             DivNoContent.Visible = False
             ' These run after the bind, so every text input whose class contains "text" is set to

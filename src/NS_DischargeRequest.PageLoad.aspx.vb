@@ -55,8 +55,8 @@ Partial Public Class NS_DischargeRequest
         Else
             divcollection.Style("display") = "none"
         End If
-        Dim radixcharacter As String = ins.FormatDecimal()
-        If radixcharacter = "#0.00" Then
+        Dim decimalFormat As String = ins.FormatDecimal()
+        If decimalFormat = "#0.00" Then
             hdn_decimal.Value = 2
         Else
             hdn_decimal.Value = 3
@@ -81,12 +81,12 @@ Partial Public Class NS_DischargeRequest
 
             hdn_url.Value = Request("From")
             hdnmhcode.Value = Session("HoCode")
-            Dim DtUsername As New DataTable
+            Dim dtBillType As New DataTable
             Dim Billingbll As New BillingBLL
 
-            DtUsername = Billingbll.GetAssameBillType(Session("HoCode").ToString())
-            If DtUsername.Rows.Count > 0 Then
-                hdnUserShift.Value = DtUsername.Rows(0)("MHC_USERCASHSHIFT") & ""
+            dtBillType = Billingbll.GetAssameBillType(Session("HoCode").ToString())
+            If dtBillType.Rows.Count > 0 Then
+                hdnUserShift.Value = dtBillType.Rows(0)("MHC_USERCASHSHIFT") & ""
             End If
             If EClaimBLL.GetMultihosp() = "Y" Then
                 If Request("receiptno") = Nothing Then

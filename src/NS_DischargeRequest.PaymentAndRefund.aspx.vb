@@ -343,9 +343,8 @@ Partial Class NS_DischargeRequest
 
         Dim objins As New InsuranceBLL
         Dim objcol As New CollectionDTO
-        Dim objcollectiondetail As New InsuranceBLL
 
-        Dim DepoChequeDD As Decimal
+        Dim BalanceAmt As Decimal
         Dim cash As Double
         Dim cheque As Double
         Dim DD As Double
@@ -354,10 +353,10 @@ Partial Class NS_DischargeRequest
 
         Dim RefundAmt As Double = 0.0
         Dim Totcollection As Decimal
-        Dim Totrefund As Decimal
-        DepoChequeDD = 0.0
-        Dim intvalid As Integer = 0
-        Dim DepositAmt As Decimal = 0.0
+        Dim TotSettled As Decimal
+        BalanceAmt = 0.0
+        Dim invalidCount As Integer = 0
+        Dim PrevRefundAmt As Decimal = 0.0
 
         If txt_refundTotal.Text.Trim.Length = 0 And txt_refundTotal.Text.Trim.Length <= 0 Then
             RunScript("ShowError('Warning','Please enter the amount')", False)
@@ -366,16 +365,16 @@ Partial Class NS_DischargeRequest
         Else
             RefundAmt = Val(txt_refundTotal.Text)
             Totcollection = Val(divLbl_TotalColl.Text)
-            Totrefund = Convert.ToDecimal(txtTTotal.Value)
-            DepositAmt = Val(hidRefundAmt.Value)
-            DepoChequeDD = Totcollection - (Totrefund + DepositAmt)
+            TotSettled = Convert.ToDecimal(txtTTotal.Value)
+            PrevRefundAmt = Val(hidRefundAmt.Value)
+            BalanceAmt = Totcollection - (TotSettled + PrevRefundAmt)
 
-            If RefundAmt > DepoChequeDD Then
-                RunScript("ShowError('Warning','Refund amount should not be greater than total collection:" & Convert.ToString(DepoChequeDD) & "')", False)
+            If RefundAmt > BalanceAmt Then
+                RunScript("ShowError('Warning','Refund amount should not be greater than total collection:" & Convert.ToString(BalanceAmt) & "')", False)
                 genfun.RunScript(Me, " $('#txt_refundCash,#txt_refunCheck,#txt_refunDD,#txt_refundCredit,#txt_refundBankTransfer').keyup();", True)
                 Return
-            ElseIf RefundAmt < DepoChequeDD Then
-                RunScript("ShowError('Warning','Refund amount should not be less than total collection:" & Convert.ToString(DepoChequeDD) & "')", False)
+            ElseIf RefundAmt < BalanceAmt Then
+                RunScript("ShowError('Warning','Refund amount should not be less than total collection:" & Convert.ToString(BalanceAmt) & "')", False)
                 genfun.RunScript(Me, " $('#txt_refundCash,#txt_refunCheck,#txt_refunDD,#txt_refundCredit,#txt_refundBankTransfer').keyup();", True)
                 Return
             End If
@@ -425,7 +424,7 @@ Partial Class NS_DischargeRequest
                 RunScript("ShowError('Warning','Enter valid cheque/dd date')", False)
                 txt_Cheque_DD_Date.Text = ""
                 txt_Cheque_DD_Date.Focus()
-                intvalid = intvalid + 1
+                invalidCount = invalidCount + 1
             End If
             objcol.ChequeOrDdNo = txt_Cheque_DD_No.Text
         End If
@@ -434,18 +433,18 @@ Partial Class NS_DischargeRequest
                 RunScript("ShowError('Warning','Enter valid expiry date')", False)
                 txt_Cheque_DD_Date.Text = ""
                 txt_Cheque_DD_Date.Focus()
-                intvalid = intvalid + 1
+                invalidCount = invalidCount + 1
             ElseIf objcol.ChequeOrDdDate < System.DateTime.Now Then
                 RunScript("ShowError('Warning','Credit card expired')", False)
                 txt_Cheque_DD_Date.Focus()
-                intvalid = intvalid + 1
+                invalidCount = invalidCount + 1
             End If
 
             objcol.ChequeOrDdNo = txt_Cheque_DD_No.Text
         End If
 
         If cheque > 0 Or DD > 0 Then
-            objcol.Bp_code = objcollectiondetail.GetbankpaymentCredit_DD
+            objcol.Bp_code = objins.GetbankpaymentCredit_DD
             objcol.ins_Banktranstype = "D"
         End If
 
@@ -458,7 +457,7 @@ Partial Class NS_DischargeRequest
             objcol.HospitalBank = Me.DropDownList_dep_bank.SelectedItem.Value
         End If
 
-        objcol.FinYear = objcollectiondetail.GetFinantialYear
+        objcol.FinYear = objins.GetFinantialYear
         objcol.CounterCode = hdnCounterCode.Value
         objcol.MultiHospitalCode = hdnmhcode.Value
         objcol.UserCode = Session("UserCode")
@@ -482,7 +481,7 @@ Partial Class NS_DischargeRequest
         objcol.RefundRemarks = txtRemarks.Value
         objcol.PatientNo = hdnPatientNo.Value.Trim
         Dim ret As Boolean
-        If intvalid = 0 Then
+        If invalidCount = 0 Then
 
             ret = objins.RefundReceiptMaster(objcol)
         End If

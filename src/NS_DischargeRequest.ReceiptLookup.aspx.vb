@@ -59,13 +59,13 @@ Partial Class NS_DischargeRequest
     ''' failure clears the totals and returns False.
     ''' </summary>
     Private Function BillList(ByVal FDate As String, ByVal TDate As String, ByVal receiptno As String) As Boolean
-        Dim InsuraceBLL As New InsuranceBLL
+        Dim objInsbll As New InsuranceBLL
         Dim dt As New DataTable
         Dim objGen As New GenFunction
         Dim frmDate, toDate As Date
-        Dim ind As Boolean
+        Dim withDetails As Boolean
         Dim recnolen As Integer = receiptno.Trim().Length
-        ind = False
+        withDetails = False
         If recnolen = 0 Then
             RunScript("ShowError('Warning','Enter receipt #')", False)
             txtRecNo.Focus()
@@ -106,7 +106,7 @@ Partial Class NS_DischargeRequest
             Return False
         End If
         Try
-            dt = InsuraceBLL.GetRecieptDetails(frmDate, toDate, receiptno, "", hdnmhcode.Value)
+            dt = objInsbll.GetRecieptDetails(frmDate, toDate, receiptno, "", hdnmhcode.Value)
 
             If dt.Rows.Count > 0 Then
                 clearAll()
@@ -143,7 +143,7 @@ Partial Class NS_DischargeRequest
                     hdnDiscCategory.Value = dt.Rows(0)("DC_CODE").ToString
                 End If
                 txtRecieptNo.InnerText = dt.Rows(0)("RC_NO")
-                Dim dt2 As DataTable
+                Dim dtTotals As DataTable
                 Dim refundamount As Decimal = 0D
                 If Not IsDBNull(dt.Rows(0)("Refund")) Then refundamount = Convert.ToDecimal(dt.Rows(0)("Refund").ToString)
                 hidRefundAmt.Value = refundamount
@@ -179,7 +179,7 @@ Partial Class NS_DischargeRequest
                 End If
                 If Not IsDBNull(dt.Rows(0)("RCC_WITHDETAILS")) Then
                     ' Any value other than "N" counts as a receipt with details.
-                    ind = IIf(dt.Rows(0)("RCC_WITHDETAILS").ToString = "N", False, True)
+                    withDetails = IIf(dt.Rows(0)("RCC_WITHDETAILS").ToString = "N", False, True)
                 End If
                 hdnCustomerCode.Value = dt.Rows(0)("CU_CODE")
                 hdnRecSlNo.Value = dt.Rows(0)("RCC_SLNO")
@@ -203,17 +203,17 @@ Partial Class NS_DischargeRequest
 
                 ' Totals are looked up by the receipt serial number stored just above, not by the
                 ' receipt text.
-                dt2 = InsuraceBLL.GetTotalAmountByRecieptNo(hdnRecSlNo.Value)
-                If dt2.Rows.Count > 0 Then
-                    lblTBill.Text = Format(dt2.Rows(0)("BILLAMOUNT"), hdndecimal.Value)
-                    lblTDiscount.Text = Format(dt2.Rows(0)("DISCOUNT"), hdndecimal.Value)
-                    hidTotDiscount.Value = Format(dt2.Rows(0)("DISCOUNT"), hdndecimal.Value)
-                    lblTExtra.Text = Format(dt2.Rows(0)("EXTRA"), hdndecimal.Value)
-                    lblTWrite.Text = Format(dt2.Rows(0)("WRITEOFF"), hdndecimal.Value)
-                    hidTotWriteOff.Value = Format(dt2.Rows(0)("WRITEOFF"), hdndecimal.Value)
-                    lblTPending.Text = Format(dt2.Rows(0)("PENDING"), hdndecimal.Value)
-                    hidTotPending.Value = Format(dt2.Rows(0)("PENDING"), hdndecimal.Value)
-                    lblTDS.Text = FormatNumber(dt2.Rows(0)("TDS"), CInt(hdn_decimal.Value), , , TriState.False)
+                dtTotals = objInsbll.GetTotalAmountByRecieptNo(hdnRecSlNo.Value)
+                If dtTotals.Rows.Count > 0 Then
+                    lblTBill.Text = Format(dtTotals.Rows(0)("BILLAMOUNT"), hdndecimal.Value)
+                    lblTDiscount.Text = Format(dtTotals.Rows(0)("DISCOUNT"), hdndecimal.Value)
+                    hidTotDiscount.Value = Format(dtTotals.Rows(0)("DISCOUNT"), hdndecimal.Value)
+                    lblTExtra.Text = Format(dtTotals.Rows(0)("EXTRA"), hdndecimal.Value)
+                    lblTWrite.Text = Format(dtTotals.Rows(0)("WRITEOFF"), hdndecimal.Value)
+                    hidTotWriteOff.Value = Format(dtTotals.Rows(0)("WRITEOFF"), hdndecimal.Value)
+                    lblTPending.Text = Format(dtTotals.Rows(0)("PENDING"), hdndecimal.Value)
+                    hidTotPending.Value = Format(dtTotals.Rows(0)("PENDING"), hdndecimal.Value)
+                    lblTDS.Text = FormatNumber(dtTotals.Rows(0)("TDS"), CInt(hdn_decimal.Value), , , TriState.False)
                     ' The receipt total is billed plus extra. TriState.False turns off digit
                     ' grouping, so the text has no thousands separators and Val can read it back
                     ' whole; Val stops at the first comma.
@@ -222,18 +222,18 @@ Partial Class NS_DischargeRequest
                     ' bill 800, extra 50 and refund 100 give a total of 850 and a balance of 50.
                     divLbl_TotalBalance.Text = FormatNumber(Val(divLbl_TotalColl.Text) - (Val(txtTTotal.Value) + Val(hidRefundAmt.Value)), CInt(Val(hdn_decimal.Value)), , , TriState.False)
                     hdnTTotal.Value = FormatNumber(Val(lblTBill.Text) + Val(lblTExtra.Text), CInt(hdn_decimal.Value), , , TriState.False)
-                    hdnTBill.Value = Format(dt2.Rows(0)("BILLAMOUNT"), hdndecimal.Value)
-                    hdnTDiscount.Value = Format(dt2.Rows(0)("DISCOUNT"), hdndecimal.Value)
-                    hdnTExtra.Value = Format(dt2.Rows(0)("EXTRA"), hdndecimal.Value)
-                    hdnTWrite.Value = Format(dt2.Rows(0)("WRITEOFF"), hdndecimal.Value)
-                    hdnTPending.Value = Format(dt2.Rows(0)("PENDING"), hdndecimal.Value)
-                    hdnTTDS.Value = Format(dt2.Rows(0)("TDS"), hdndecimal.Value)
+                    hdnTBill.Value = Format(dtTotals.Rows(0)("BILLAMOUNT"), hdndecimal.Value)
+                    hdnTDiscount.Value = Format(dtTotals.Rows(0)("DISCOUNT"), hdndecimal.Value)
+                    hdnTExtra.Value = Format(dtTotals.Rows(0)("EXTRA"), hdndecimal.Value)
+                    hdnTWrite.Value = Format(dtTotals.Rows(0)("WRITEOFF"), hdndecimal.Value)
+                    hdnTPending.Value = Format(dtTotals.Rows(0)("PENDING"), hdndecimal.Value)
+                    hdnTTDS.Value = Format(dtTotals.Rows(0)("TDS"), hdndecimal.Value)
                     lblRecNo.Text = dt.Rows(0)("RC_NO")
 
                     ' When the collected amount matches the total and the receipt has details, the
                     ' bills are not loaded unless chkWithbills is checked. Returning False stops
                     ' btnSearch_Click from loading bills and locking the inputs.
-                    If (Val(divLbl_TotalColl.Text) = Val(txtTTotal.Value) And ind = True) AndAlso Val(divLbl_TotalColl.Text) > 0 Then
+                    If (Val(divLbl_TotalColl.Text) = Val(txtTTotal.Value) And withDetails = True) AndAlso Val(divLbl_TotalColl.Text) > 0 Then
                         If Not chkWithbills.Checked Then
                             RefundButton.Visible = False
                             RunScript("$('#btnPrint').show();")
@@ -242,7 +242,7 @@ Partial Class NS_DischargeRequest
                             Return False
                         End If
 
-                    ElseIf Val(divLbl_TotalColl.Text) = Val(txtTTotal.Value) And ind = True AndAlso Val(divLbl_TotalColl.Text) = 0 Then
+                    ElseIf Val(divLbl_TotalColl.Text) = Val(txtTTotal.Value) And withDetails = True AndAlso Val(divLbl_TotalColl.Text) = 0 Then
                         RunScript("ShowError('Warning','Amount settled.')")
                         RunScript("$('#btnPrint').hide();")
                         Return False

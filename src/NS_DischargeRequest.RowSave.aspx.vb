@@ -16,7 +16,7 @@ Partial Public Class NS_DischargeRequest
 #Region "Receipt Details"
 
   Protected Sub grdBatch_RowCommand(ByVal sender As Object, ByVal e As System.Web.UI.WebControls.GridViewCommandEventArgs) Handles grdBatch.RowCommand
-    Dim ObjPatBll As New InsuranceBLL
+    Dim ObjInsBll As New InsuranceBLL
     Dim ObjReceiptDtldto As New ReceiptDetailsDto
     Dim ObjDto As New DTO
     Dim ObjCdDto As New CollectionDTO
@@ -48,7 +48,7 @@ Partial Public Class NS_DischargeRequest
         ' number typed in txtRecNo.
         If chkWithbills.Checked = True Then
           ObjDto.MultiHospitalCode = hdnmhcode.Value
-          hdnRecNo.Value = ObjPatBll.GenerateReceiptNo(ObjDto)
+          hdnRecNo.Value = ObjInsBll.GenerateReceiptNo(ObjDto)
           ObjCdDto.RecieptNo = hdnRecNo.Value
 
           If genfun.ConvertToDate(txtRecDate.Value, ObjCdDto.receiptDate, "dd/MM/yyyy") = False Then
@@ -301,7 +301,7 @@ Partial Public Class NS_DischargeRequest
               Dim dt_user As DataTable
               Dim dt_Hosp As DataTable
               Dim writeofflimit As Object
-              WriteoffAuthority = ObjPatBll.GetHospitalHOC()
+              WriteoffAuthority = ObjInsBll.GetHospitalHOC()
               ' The write-off limit applies only when the hospital flag is "Y" and the user lacks
               ' the WRITEOFF_LIMIT menu entry. Users with that entry skip the check.
               If WriteoffAuthority = "Y" Then
@@ -336,7 +336,7 @@ Partial Public Class NS_DischargeRequest
               End If
               ObjReceiptDtldto.RecieptSlno = hdnRecSlNo.Value
               ObjReceiptDtldto.Remarks = txtRemarks.Text
-              resp = ObjPatBll.InsertRecieptDetails(ObjReceiptDtldto)
+              resp = ObjInsBll.InsertRecieptDetails(ObjReceiptDtldto)
 
               If resp Then
                 If chkWithbills.Checked <> True Then
@@ -477,7 +477,7 @@ Partial Public Class NS_DischargeRequest
   End Sub
 
   Protected Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
-    Dim objemi As New EClaimBLL
+    Dim objEClaim As New EClaimBLL
     clearAll()
     cleardiv()
     ' Cancel resets the range to today only, unlike Clear's six months.
@@ -489,7 +489,7 @@ Partial Public Class NS_DischargeRequest
     txtRTDate.Enabled = True
     txtRecNo.Enabled = True
     ' The counter label shows only for multi-hospital setups.
-    If objemi.GetMultihosp() = "Y" Then
+    If objEClaim.GetMultihosp() = "Y" Then
       lblCounter.Style("display") = "normal"
     End If
     divLbl_RecDate.InnerText = ""

@@ -12,9 +12,9 @@ Partial Public Class NS_DischargeRequest
         Dim lst As List(Of ReceiptDetailsDto)
         Dim objInsDTO As New InsuranceDto
         lst = New List(Of ReceiptDetailsDto)
-        Dim dTransferAmount, dScanAmount, dCashAmount, dChequeAmount, dCreditAmount, dDDAmount As Double
+        Dim dTransferAmount, dRowAmount, dCashAmount, dChequeAmount, dCreditAmount, dDDAmount As Double
         Dim objGen As New GenFunction
-        dScanAmount = 0
+        dRowAmount = 0
         Dim iRowCount As Integer
         Dim dPaidTotal As Double = 0
         dChequeAmount = 0
@@ -23,7 +23,7 @@ Partial Public Class NS_DischargeRequest
         dTransferAmount = 0
         objDto = New DTO
         collection = New CollectionDTO
-        Dim iccount As Integer = 0
+        Dim iEmptyRows As Integer = 0
         Dim iReceiptOrder As Integer
         Dim CollectionResponse As Boolean
         Dim objRec As ReceiptDetailsDto
@@ -46,7 +46,7 @@ Partial Public Class NS_DischargeRequest
                             objRec.Order = iReceiptOrder + iRowCount
                             spaid = CType(grdBatch.Rows(iRowCount).FindControl("txtPaid"), TextBox).Text
                             sRejected = CType(grdBatch.Rows(iRowCount).FindControl("txtReject"), TextBox).Text
-                            Dim strPatie As String = CType(grdBatch.Rows(iRowCount).FindControl("txtRemarks"), TextBox).Text
+                            Dim sRemarks As String = CType(grdBatch.Rows(iRowCount).FindControl("txtRemarks"), TextBox).Text
                             sdiscount = CType(grdBatch.Rows(iRowCount).FindControl("txtDiscount"), TextBox).Text
                             sWriteoff = CType(grdBatch.Rows(iRowCount).FindControl("txtWriteOff"), TextBox).Text
                             sextraAmount = CType(grdBatch.Rows(iRowCount).FindControl("txtExtra"), TextBox).Text
@@ -58,8 +58,8 @@ Partial Public Class NS_DischargeRequest
                                 Exit Sub
                             End If
                             If Not (Val(spaid) = 0 And Val(sWriteoff) = 0) Then
-                                dScanAmount = Convert.ToDecimal(spaid) + Convert.ToDecimal(sdiscount) + Convert.ToDecimal(sWriteoff) + Convert.ToDecimal(sRejected) + Convert.ToDecimal(sextraAmount)
-                                If Convert.ToDecimal(dScanAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
+                                dRowAmount = Convert.ToDecimal(spaid) + Convert.ToDecimal(sdiscount) + Convert.ToDecimal(sWriteoff) + Convert.ToDecimal(sRejected) + Convert.ToDecimal(sextraAmount)
+                                If Convert.ToDecimal(dRowAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
                                     RunScript("ShowError('Warning','Billed amount cannot greater than <br> amount due')", False)
                                     Exit Sub
                                 End If
@@ -98,9 +98,9 @@ Partial Public Class NS_DischargeRequest
                                 objRec.ExtraAmount = Format(Val(sextraAmount), hdndecimal.Value)
                                 objRec.WriteOff = Format(Val(sWriteoff), hdndecimal.Value)
 
-                                Dim suserwisediscont As String = ""
-                                suserwisediscont = objInsbll.GetHospitalHOC()
-                                If suserwisediscont = "Y" Then
+                                Dim sWriteoffAuthority As String = ""
+                                sWriteoffAuthority = objInsbll.GetHospitalHOC()
+                                If sWriteoffAuthority = "Y" Then
                                     Dim objMenuBll As New MenuBLL
                                     Dim dtQuery As DataTable
                                     Dim fRows As DataRow()
@@ -113,23 +113,23 @@ Partial Public Class NS_DischargeRequest
                                         Dim objHosBll As New HospitalBLL
                                         Dim dtHosAmount As DataTable = objHosBll.GetMultiHospital(Session("UserCode"), hdnmhcode.Value)
                                         If dtHosAmount.Rows.Count > 0 Then
-                                            Dim dciffAmount As Object = dtHosAmount.Rows(0)("MHN_WRTOFFLIMIT")
+                                            Dim dWriteOffLimit As Object = dtHosAmount.Rows(0)("MHN_WRTOFFLIMIT")
 
-                                            If Val(sTdsAmount) > dciffAmount Then
+                                            If Val(sTdsAmount) > dWriteOffLimit Then
                                                 RunScript("ShowError('Warning','WriteOff exceeded')", False)
                                                 Exit Sub
                                             End If
-                                            If objRec.Discount > dciffAmount Then
+                                            If objRec.Discount > dWriteOffLimit Then
                                                 RunScript("ShowError('Warning','WriteOff exceeded')", False)
                                                 CType(grdBatch.Rows(iRowCount).FindControl("txtDiscount"), TextBox).Focus()
                                                 Exit Sub
                                             End If
-                                            If objRec.ExtraAmount > dciffAmount Then
+                                            If objRec.ExtraAmount > dWriteOffLimit Then
                                                 RunScript("ShowError('Warning','WriteOff exceeded')", False)
                                                 CType(grdBatch.Rows(iRowCount).FindControl("txtExtra"), TextBox).Focus()
                                                 Exit Sub
                                             End If
-                                            If objRec.WriteOff > dciffAmount Then
+                                            If objRec.WriteOff > dWriteOffLimit Then
                                                 RunScript("ShowError('Warning','WriteOff exceeded')", False)
                                                 CType(grdBatch.Rows(iRowCount).FindControl("txtWriteOff"), TextBox).Focus()
                                                 Exit Sub
@@ -137,7 +137,7 @@ Partial Public Class NS_DischargeRequest
                                         End If
                                     End If
                                 End If
-                                objRec.Remarks = strPatie
+                                objRec.Remarks = sRemarks
                                 lst.Add(objRec)
 
                             Else
@@ -191,7 +191,7 @@ Partial Public Class NS_DischargeRequest
                             objRec = New ReceiptDetailsDto
                             Dim txtpaid1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtPaid"), TextBox)
                             Dim txtreject1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtReject"), TextBox)
-                            Dim txtpatient1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtRemarks"), TextBox)
+                            Dim txtRemarks1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtRemarks"), TextBox)
                             Dim txtpdiscount1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtDiscount"), TextBox)
                             Dim txtpwriteoff1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtWriteOff"), TextBox)
                             Dim txtpextraamount1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtExtra"), TextBox)
@@ -204,8 +204,8 @@ Partial Public Class NS_DischargeRequest
                                     iReceiptOrder = iReceiptOrder + 1
                                 End If
                                 objRec.Order = iReceiptOrder
-                                dScanAmount = Convert.ToDecimal(txtpdiscount1.Text) + Convert.ToDecimal(txtpwriteoff1.Text)
-                                If Convert.ToDecimal(dScanAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
+                                dRowAmount = Convert.ToDecimal(txtpdiscount1.Text) + Convert.ToDecimal(txtpwriteoff1.Text)
+                                If Convert.ToDecimal(dRowAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
                                     RunScript("ShowError('Warning','Collected amount cannot be greater than  <br> pending amount ')", False)
                                     grdBatch.Rows(iRowCount).FindControl("txtDiscount").Focus()
                                     Exit Sub
@@ -262,9 +262,9 @@ Partial Public Class NS_DischargeRequest
                                     objRec.ExtraAmount = Format(Val(txtpextraamount1.Text), hdndecimal.Value)
                                     objRec.WriteOff = Format(Val(txtpwriteoff1.Text), hdndecimal.Value)
 
-                                    Dim suserwisediscont As String = ""
-                                    suserwisediscont = objInsbll.GetHospitalHOC()
-                                    If suserwisediscont = "Y" Then
+                                    Dim sWriteoffAuthority As String = ""
+                                    sWriteoffAuthority = objInsbll.GetHospitalHOC()
+                                    If sWriteoffAuthority = "Y" Then
                                         Dim objMenuBll As New MenuBLL
                                         Dim dtQuery As DataTable
 
@@ -274,8 +274,8 @@ Partial Public Class NS_DischargeRequest
                                             Dim objHosBll As New HospitalBLL
                                             Dim dtHosAmount As DataTable = objHosBll.GetMultiHospital(Session("UserCode"), hdnmhcode.Value)
                                             If dtHosAmount.Rows.Count > 0 Then
-                                                Dim dciffAmount As Object = dtHosAmount.Rows(0)("MHN_WRTOFFLIMIT")
-                                                If objRec.WriteOff > dciffAmount Then
+                                                Dim dWriteOffLimit As Object = dtHosAmount.Rows(0)("MHN_WRTOFFLIMIT")
+                                                If objRec.WriteOff > dWriteOffLimit Then
                                                     RunScript("ShowError('Warning','WriteOff exceeded');", False)
                                                     txtpwriteoff1.Focus()
                                                     Exit Sub
@@ -284,15 +284,15 @@ Partial Public Class NS_DischargeRequest
                                         End If
                                     End If
 
-                                    objRec.Remarks = txtpatient1.Text
+                                    objRec.Remarks = txtRemarks1.Text
                                     objRec.PtNo = hdnPatientNo.Value.Trim
                                     lst.Add(objRec)
                                 End If
                             Else
-                                iccount = iccount + 1
+                                iEmptyRows = iEmptyRows + 1
                             End If
                         Next
-                        If iccount = grdBatch.Rows.Count Then
+                        If iEmptyRows = grdBatch.Rows.Count Then
                             RunScript("ShowError('Warning','Enter discount or writeoff amount')", False)
                             grdBatch.Rows(0).FindControl("txtDiscount").Focus()
                             Exit Sub
@@ -333,17 +333,17 @@ Partial Public Class NS_DischargeRequest
                     End If
                     collection.CustomerCode = hdnCustomerCode.Value
 
-                    Dim iccc As Double = 0
+                    Dim dPaidSum As Double = 0
                     Dim txtpaid As TextBox
                     For iRowCount = 0 To grdBatch.Rows.Count - 1
                         txtpaid = CType(grdBatch.Rows(iRowCount).FindControl("txtPaid"), TextBox)
-                        iccc = iccc + Convert.ToDecimal(txtpaid.Text)
+                        dPaidSum = dPaidSum + Convert.ToDecimal(txtpaid.Text)
                     Next
                     If hdntotalamt.Value = "" Then
                         hdntotalamt.Value = "0"
                     End If
 
-                    If Not Convert.ToDecimal(hdntotalamt.Value) = Convert.ToDecimal(iccc) Or Convert.ToDecimal(hdntotalamt.Value) > Convert.ToDecimal(iccc) Or Convert.ToDecimal(hdntotalamt.Value) < Convert.ToDecimal(iccc) Then
+                    If Not Convert.ToDecimal(hdntotalamt.Value) = Convert.ToDecimal(dPaidSum) Or Convert.ToDecimal(hdntotalamt.Value) > Convert.ToDecimal(dPaidSum) Or Convert.ToDecimal(hdntotalamt.Value) < Convert.ToDecimal(dPaidSum) Then
                         RunScript("ShowError('Warning','Receipt amount and collection amount not tally')", False)
                         Exit Sub
                     End If
@@ -471,7 +471,7 @@ Partial Public Class NS_DischargeRequest
                             objRec = New ReceiptDetailsDto
                             Dim txtpaid1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtPaid"), TextBox)
                             Dim txtreject1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtReject"), TextBox)
-                            Dim txtpatient1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtRemarks"), TextBox)
+                            Dim txtRemarks1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtRemarks"), TextBox)
                             Dim txtpdiscount1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtDiscount"), TextBox)
                             Dim txtpwriteoff1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtWriteOff"), TextBox)
                             Dim txtpextraamount1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtExtra"), TextBox)
@@ -489,8 +489,8 @@ Partial Public Class NS_DischargeRequest
                                     iReceiptOrder = iReceiptOrder + 1
                                 End If
                                 objRec.Order = iReceiptOrder
-                                dScanAmount = Convert.ToDecimal(txtpaid1.Text) + Convert.ToDecimal(txtpdiscount1.Text) + Convert.ToDecimal(txtpwriteoff1.Text) + Convert.ToDecimal(txtreject1.Text)
-                                If Convert.ToDecimal(dScanAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
+                                dRowAmount = Convert.ToDecimal(txtpaid1.Text) + Convert.ToDecimal(txtpdiscount1.Text) + Convert.ToDecimal(txtpwriteoff1.Text) + Convert.ToDecimal(txtreject1.Text)
+                                If Convert.ToDecimal(dRowAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
                                     RunScript("ShowError('Warning','Billed amount cannot greater than <br> amount due')", False)
                                     Exit Sub
                                 Else
@@ -537,9 +537,9 @@ Partial Public Class NS_DischargeRequest
                                     objRec.ExtraAmount = Format(Val(txtpextraamount1.Text), hdndecimal.Value)
                                     objRec.WriteOff = Format(Val(txtpwriteoff1.Text), hdndecimal.Value)
 
-                                    Dim suserwisediscont As String = ""
-                                    suserwisediscont = objInsbll.GetHospitalHOC()
-                                    If suserwisediscont = "Y" Then
+                                    Dim sWriteoffAuthority As String = ""
+                                    sWriteoffAuthority = objInsbll.GetHospitalHOC()
+                                    If sWriteoffAuthority = "Y" Then
                                         Dim objMenuBll As New MenuBLL
                                         Dim dtQuery As DataTable
 
@@ -549,8 +549,8 @@ Partial Public Class NS_DischargeRequest
                                             Dim objHosBll As New HospitalBLL
                                             Dim dtHosAmount As DataTable = objHosBll.GetMultiHospital(Session("UserCode"), hdnmhcode.Value)
                                             If dtHosAmount.Rows.Count > 0 Then
-                                                Dim dciffAmount As Object = dtHosAmount.Rows(0)("MHN_WRTOFFLIMIT")
-                                                If objRec.WriteOff > dciffAmount Then
+                                                Dim dWriteOffLimit As Object = dtHosAmount.Rows(0)("MHN_WRTOFFLIMIT")
+                                                If objRec.WriteOff > dWriteOffLimit Then
                                                     RunScript("ShowError('Warning','WriteOff exceeded');", False)
                                                     txtpwriteoff1.Focus()
                                                     Exit Sub
@@ -559,15 +559,15 @@ Partial Public Class NS_DischargeRequest
                                         End If
                                     End If
 
-                                    objRec.Remarks = txtpatient1.Text
+                                    objRec.Remarks = txtRemarks1.Text
                                     objRec.PtNo = hdnPatientNo.Value.Trim
                                     lst.Add(objRec)
                                 End If
                             Else
-                                iccount = iccount + 1
+                                iEmptyRows = iEmptyRows + 1
                             End If
                         Next
-                        If iccount = grdBatch.Rows.Count Then
+                        If iEmptyRows = grdBatch.Rows.Count Then
                             RunScript("ShowError('Warning','Enter paid amount')", False)
                             grdBatch.Rows(0).FindControl("txtPaid").Focus()
                             Exit Sub
@@ -633,7 +633,7 @@ Partial Public Class NS_DischargeRequest
                             objRec = New ReceiptDetailsDto
                             Dim txtpaid1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtPaid"), TextBox)
                             Dim txtreject1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtReject"), TextBox)
-                            Dim txtpatient1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtRemarks"), TextBox)
+                            Dim txtRemarks1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtRemarks"), TextBox)
                             Dim txtpdiscount1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtDiscount"), TextBox)
                             Dim txtpwriteoff1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtWriteOff"), TextBox)
                             Dim txtpextraamount1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtExtra"), TextBox)
@@ -646,8 +646,8 @@ Partial Public Class NS_DischargeRequest
                                     iReceiptOrder = iReceiptOrder + 1
                                 End If
                                 objRec.Order = iReceiptOrder
-                                dScanAmount = Convert.ToDecimal(txtpdiscount1.Text) + Convert.ToDecimal(txtpwriteoff1.Text)
-                                If Convert.ToDecimal(dScanAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
+                                dRowAmount = Convert.ToDecimal(txtpdiscount1.Text) + Convert.ToDecimal(txtpwriteoff1.Text)
+                                If Convert.ToDecimal(dRowAmount) > Convert.ToDecimal(grdBatch.Rows(iRowCount).Cells(7).Text) Then
                                     RunScript("ShowError('Warning','Collected amount cannot be greater than  <br> pending amount ')", False)
                                     grdBatch.Rows(iRowCount).FindControl("txtDiscount").Focus()
                                     Exit Sub
@@ -696,9 +696,9 @@ Partial Public Class NS_DischargeRequest
                                     objRec.ExtraAmount = Format(Val(txtpextraamount1.Text), hdndecimal.Value)
                                     objRec.WriteOff = Format(Val(txtpwriteoff1.Text), hdndecimal.Value)
 
-                                    Dim suserwisediscont As String = ""
-                                    suserwisediscont = objInsbll.GetHospitalHOC()
-                                    If suserwisediscont = "Y" Then
+                                    Dim sWriteoffAuthority As String = ""
+                                    sWriteoffAuthority = objInsbll.GetHospitalHOC()
+                                    If sWriteoffAuthority = "Y" Then
                                         Dim objMenuBll As New MenuBLL
                                         Dim dtQuery As DataTable
 
@@ -708,8 +708,8 @@ Partial Public Class NS_DischargeRequest
                                             Dim objHosBll As New HospitalBLL
                                             Dim dtHosAmount As DataTable = objHosBll.GetMultiHospital(Session("UserCode"), hdnmhcode.Value)
                                             If dtHosAmount.Rows.Count > 0 Then
-                                                Dim dciffAmount As Object = dtHosAmount.Rows(0)("MHN_WRTOFFLIMIT")
-                                                If objRec.WriteOff > dciffAmount Then
+                                                Dim dWriteOffLimit As Object = dtHosAmount.Rows(0)("MHN_WRTOFFLIMIT")
+                                                If objRec.WriteOff > dWriteOffLimit Then
                                                     RunScript("ShowError('Warning','WriteOff exceeded');", False)
                                                     txtpwriteoff1.Focus()
                                                     Exit Sub
@@ -718,15 +718,15 @@ Partial Public Class NS_DischargeRequest
                                         End If
                                     End If
 
-                                    objRec.Remarks = txtpatient1.Text
+                                    objRec.Remarks = txtRemarks1.Text
                                     objRec.PtNo = hdnPatientNo.Value.Trim
                                     lst.Add(objRec)
                                 End If
                             Else
-                                iccount = iccount + 1
+                                iEmptyRows = iEmptyRows + 1
                             End If
                         Next
-                        If iccount = grdBatch.Rows.Count Then
+                        If iEmptyRows = grdBatch.Rows.Count Then
                             RunScript("ShowError('Warning','Enter discount or writeoff amount')", False)
                             grdBatch.Rows(0).FindControl("txtDiscount").Focus()
                             Exit Sub
