@@ -106,7 +106,7 @@ Partial Class NS_DischargeRequest
             ' Short bill numbers are left-padded with zeros to six characters, so "123" becomes
             ' "000123". Longer input passes unchanged because PadLeft never truncates.
             If txtSearch.Text.Trim.Length <> 6 Then
-                txtSearch.Text = txtSearch.Text.ToString.PadLeft(6, "0")
+                txtSearch.Text = txtSearch.Text.PadLeft(6, "0")
             End If
 
             ' At least one module is required only for a bill-number search. The other search

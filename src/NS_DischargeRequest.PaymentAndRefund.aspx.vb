@@ -358,7 +358,7 @@ Partial Class NS_DischargeRequest
         Dim invalidCount As Integer = 0
         Dim PrevRefundAmt As Decimal = 0.0
 
-        If txt_refundTotal.Text.Trim.Length = 0 And txt_refundTotal.Text.Trim.Length <= 0 Then
+        If txt_refundTotal.Text.Trim.Length = 0 Then
             RunScript("ShowError('Warning','Please enter the amount')", False)
             genfun.RunScript(Me, " $('#txt_refundCash,#txt_refunCheck,#txt_refunDD,#txt_refundCredit,#txt_refundBankTransfer').keyup();", True)
             Return

@@ -76,7 +76,7 @@ Partial Class NS_DischargeRequest
         If recnolen < 6 Then
             ' Receipt numbers shorter than six characters are left-padded with zeros, and the
             ' padded value is written back to the textbox. For example "123" becomes "000123".
-            txtRecNo.Text = receiptno.ToString.PadLeft(6, "0"c)
+            txtRecNo.Text = receiptno.PadLeft(6, "0"c)
             receiptno = txtRecNo.Text
         End If
         If chkWithbills.Checked = True Then

@@ -41,7 +41,7 @@ Partial Public Class NS_DischargeRequest
 
       If e.CommandName = "Save" Then
         ' CommandArgument carries a 1-based row number, so 3 selects Rows(2).
-        Dim positionIndex As Integer = Val(CInt(e.CommandArgument.ToString())) - 1
+        Dim positionIndex As Integer = CInt(e.CommandArgument) - 1
         hidgrdid.Value = "grdBatch_txtPaid_" & positionIndex
         ' With bills checked, a new receipt master is made ready here and stored once the row has
         ' passed its checks, and the row is posted to it. Otherwise the row joins the receipt
@@ -77,7 +77,7 @@ Partial Public Class NS_DischargeRequest
 
           ' The receipt total must equal this row's paid amount exactly. Comparing as Decimal lets
           ' "100" match "100.00".
-          If Convert.ToDecimal(hdntotalamt.Value) <> Convert.ToDecimal(txt_paid.Text) Or Convert.ToDecimal(hdntotalamt.Value) > Convert.ToDecimal(txt_paid.Text) Or Convert.ToDecimal(hdntotalamt.Value) < Convert.ToDecimal(txt_paid.Text) Then
+          If Convert.ToDecimal(hdntotalamt.Value) <> Convert.ToDecimal(txt_paid.Text) Then
             RunScript("ShowError('Warning','Receipt amount and collection amount not tally')", False)
             Exit Sub
           End If
@@ -183,7 +183,7 @@ Partial Public Class NS_DischargeRequest
           If ddlSwipe.SelectedIndex > 0 Then
             ' The swipe value holds the bank first and the swipe code second, separated by a
             ' comma. The bank part replaces any HospitalBank set above.
-            Dim data1 As String() = ddlSwipe.SelectedValue.ToString().Split(New Char() {","c})
+            Dim data1 As String() = ddlSwipe.SelectedValue.Split(New Char() {","c})
             If data1.Length > 0 Then
               If data1(1) <> "" Then
                 ObjCdDto.creditCardswipe_code = data1(1)
@@ -201,7 +201,7 @@ Partial Public Class NS_DischargeRequest
           ObjCdDto.FinYear = objbll.GetFinantialYear()
           ObjCdDto.CounterCode = hdnCounterCode.Value
           ObjCdDto.MultiHospitalCode = hdnmhcode.Value
-          ObjCdDto.UserCode = CType(Session("UserCode"), String)
+          ObjCdDto.UserCode = Session("UserCode")
         Else
           hdnRecNo.Value = txtRecNo.Text
         End If
@@ -267,7 +267,7 @@ Partial Public Class NS_DischargeRequest
                 ObjReceiptDtldto.CounterCode = grdBatch.DataKeys(grdindex).Values(3).ToString()
               End If
               ObjReceiptDtldto.EnterDate = DateTime.Now
-              ObjReceiptDtldto.UserCode = CType(Session("UserCode"), String)
+              ObjReceiptDtldto.UserCode = Session("UserCode")
               ObjReceiptDtldto.IPNo = grdBatch.DataKeys(grdindex).Values(2).ToString()
 
               ObjReceiptDtldto.Modules = grdBatch.DataKeys(grdindex).Values(0).ToString()

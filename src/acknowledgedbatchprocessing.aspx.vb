@@ -40,7 +40,7 @@ Partial Public Class NS_DischargeRequest
                         Dim sPatient As String
                         Dim sWriteoff As String
 
-                        iReceiptOrder = Val(objInsbll.receiptorder(hdnRecSlNo.Value))
+                        iReceiptOrder = objInsbll.receiptorder(hdnRecSlNo.Value)
                         For iRowCount = 0 To grdBatch.Rows.Count - 1
                             objRec = New ReceiptDetailsDto
                             objRec.Order = iReceiptOrder + iRowCount
@@ -186,7 +186,7 @@ Partial Public Class NS_DischargeRequest
                     If grdBatch.Rows.Count > 0 Then
                         Dim dDisputedAmount As Decimal
 
-                        iReceiptOrder = Val(objInsbll.receiptorder(hdnRecSlNo.Value))
+                        iReceiptOrder = objInsbll.receiptorder(hdnRecSlNo.Value)
                         For iRowCount = 0 To grdBatch.Rows.Count - 1
                             objRec = New ReceiptDetailsDto
                             Dim txtpaid1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtPaid"), TextBox)
@@ -343,7 +343,7 @@ Partial Public Class NS_DischargeRequest
                         hdntotalamt.Value = "0"
                     End If
 
-                    If Not Convert.ToDecimal(hdntotalamt.Value) = Convert.ToDecimal(dPaidSum) Or Convert.ToDecimal(hdntotalamt.Value) > Convert.ToDecimal(dPaidSum) Or Convert.ToDecimal(hdntotalamt.Value) < Convert.ToDecimal(dPaidSum) Then
+                    If Convert.ToDecimal(hdntotalamt.Value) <> Convert.ToDecimal(dPaidSum) Then
                         RunScript("ShowError('Warning','Receipt amount and collection amount not tally')", False)
                         Exit Sub
                     End If
@@ -466,7 +466,7 @@ Partial Public Class NS_DischargeRequest
 
                 If hdnRecNo.Value.Trim.Length > 0 Then
                     If grdBatch.Rows.Count > 0 Then
-                        iReceiptOrder = Val(objInsbll.receiptorder(hdnRecSlNo.Value))
+                        iReceiptOrder = objInsbll.receiptorder(hdnRecSlNo.Value)
                         For iRowCount = 0 To grdBatch.Rows.Count - 1
                             objRec = New ReceiptDetailsDto
                             Dim txtpaid1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtPaid"), TextBox)
@@ -628,7 +628,7 @@ Partial Public Class NS_DischargeRequest
                     collection.CustomerCode = hdnCustomerCode.Value.Trim
 
                     If grdBatch.Rows.Count > 0 Then
-                        iReceiptOrder = Val(objInsbll.receiptorder(hdnRecSlNo.Value))
+                        iReceiptOrder = objInsbll.receiptorder(hdnRecSlNo.Value)
                         For iRowCount = 0 To grdBatch.Rows.Count - 1
                             objRec = New ReceiptDetailsDto
                             Dim txtpaid1 As TextBox = CType(grdBatch.Rows(iRowCount).FindControl("txtPaid"), TextBox)
