@@ -94,7 +94,6 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' empty when it was not stored.
         ''' </summary>
         Public Function InsertReceiptMaster(ByVal collection As CollectionDTO, ByVal tran As IDbTransaction) As CollectionDTO
-            collection.RecieptSlno = ""
             Try
                 Db.InTransaction(tran, Sub(t) StoreReceipt(t, collection))
             Catch ex As Exception
